@@ -34,7 +34,7 @@ Public Class Form1
 
         ' When this file exists on the active server, the program exits before any local data is
         ' touched.
-        If FileIsOnWeb(ActiveSite & "/DocsDemoC/DSBLdemoC.txt") Then
+        If FileIsOnAbos3(ActiveSite & "/DocsDemoC/DSBLdemoC.txt") Then
             End
         End If
 
@@ -371,8 +371,8 @@ Public Class Form1
         Try
             ' The trailing separator stops a sibling such as C:\Windows\xlldcX from passing as
             ' inside C:\Windows\xlldc. Any path that GetFullPath rejects returns False.
-            Dim basePath As String = IO.Path.GetFullPath(baseFolder).TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
-            Dim fullPath As String = IO.Path.GetFullPath(filePath)
+            Dim basePath As String = IO.Path.GetFullPath(baseFolder).Replace(IO.Path.AltDirectorySeparatorChar, IO.Path.DirectorySeparatorChar).TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
+            Dim fullPath As String = IO.Path.GetFullPath(filePath).Replace(IO.Path.AltDirectorySeparatorChar, IO.Path.DirectorySeparatorChar)
             Return fullPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase)
         Catch ex As Exception
             Return False

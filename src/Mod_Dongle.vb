@@ -67,7 +67,7 @@ Module Mod_Dongle
             Return (False)
         Else
             Dim CC As String
-            If Left(CodeClient, 1) = "C" And Right(CodeClient, 1) = "E" Then
+            If Microsoft.VisualBasic.Left(CodeClient, 1) = "C" And Microsoft.VisualBasic.Right(CodeClient, 1) = "E" Then
                 CC = Mid(CodeClient, 2, 4)
             Else
                 CC = CodeClient
