@@ -1,0 +1,93 @@
+''' <summary>
+''' Detailed search: subjects, judge, years, decision number and words of the summary. The
+''' criteria go through Module1 to Form3.RechMulti, which runs on a background thread.
+''' </summary>
+Public Class Form2
+
+    Private Sub Form2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Cursor = Cursors.WaitCursor
+        Me.Hide()
+        ByeBye()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the lists from the data files, then shows the criteria of the last search, or the
+    ''' prompt values while they are unset.
+    ''' </summary>
+    Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            FileOpen(1, "C:\Windows\xlldc\suj.txt", OpenMode.Input)
+            Do While Not EOF(1)
+                lbxSujets.Items.Add(LineInput(1))
+            Loop
+            FileClose(1)
+            FileOpen(1, "C:\Windows\xlldc\jug.txt", OpenMode.Input)
+            Do While Not EOF(1)
+                cbxJuge.Items.Add(LineInput(1))
+            Loop
+            FileClose(1)
+            FileOpen(1, "C:\Windows\xlldc\ann.txt", OpenMode.Input)
+            Do While Not EOF(1)
+                Dim annee As String = LineInput(1)
+                cbxAnneeDepart.Items.Add(annee)
+                cbxAnneeArrivee.Items.Add(annee)
+            Loop
+            FileClose(1)
+
+            For Each sujet As String In Split(SujetMultiAChercher, "+")
+                If lbxSujets.Items.Contains(sujet) Then lbxSujets.SetSelected(lbxSujets.Items.IndexOf(sujet), True)
+            Next
+            If JugeAChercher <> "" Then cbxJuge.Text = JugeAChercher
+            If AnneeDepartAChercher <> "" Then cbxAnneeDepart.Text = AnneeDepartAChercher
+            If AnneeArriveeAChercher <> "" Then cbxAnneeArrivee.Text = AnneeArriveeAChercher
+            tbxNumArret.Text = NumArretAChercher
+            tbxResumeContient.Text = ResumeContientAChercher
+        Catch ex As Exception
+            EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass Form2_Load", ex.ToString & vbCrLf & vbCrLf & WinVersion)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' RechMulti keeps the decisions of the chosen judge, so a search without one is refused.
+    ''' </summary>
+    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
+        If cbxJuge.Text = "كل القضاة" Or cbxJuge.Text = "" Then
+            MsgBox("الرجاء إختيار قاض على الأقل", MsgBoxStyle.MsgBoxRight, "المرجع كساندر")
+            Exit Sub
+        End If
+
+        Dim sujets As String = ""
+        For Each sujet As String In lbxSujets.SelectedItems
+            sujets &= "+" & sujet
+        Next
+        SujetMultiAChercher = sujets.Trim("+")
+        JugeAChercher = cbxJuge.Text
+        AnneeDepartAChercher = cbxAnneeDepart.Text
+        AnneeArriveeAChercher = cbxAnneeArrivee.Text
+        NumArretAChercher = tbxNumArret.Text
+        ResumeContientAChercher = tbxResumeContient.Text
+
+        Me.Cursor = Cursors.WaitCursor
+        Form3AsBookmark = False
+        OuSuisJe = "inForm2"
+
+        Me.Hide()
+        Dim MyForm3 As New Form3
+        MyForm3.Show()
+        aThread = New Threading.Thread(AddressOf MyForm3.RechMulti)
+        aThread.IsBackground = True
+        aThread.Start()
+    End Sub
+
+    Private Sub cmdRetour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRetour.Click
+        Me.Hide()
+        Dim formFirst As New Form1
+        formFirst.Show()
+    End Sub
+
+    Private Sub tbxNumArret_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbxNumArret.KeyPress, tbxResumeContient.KeyPress, cbxJuge.KeyPress
+        If ForceArabic Then
+            e.KeyChar = LatinToArabic(e.KeyChar)
+        End If
+    End Sub
+End Class
