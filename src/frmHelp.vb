@@ -67,7 +67,7 @@ Public Class frmHelp
 
     Private Sub btnHelpSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpSearch.Click
         On Error Resume Next
-        FileOpen(1, "C:\Windows\xlldc\chel.txt", OpenMode.Input)
+        FileOpen(1, "C:\Windows\xlldc\hel.txt", OpenMode.Input)
         LineInput(1)
         LineInput(1)
         LineInput(1)
