@@ -98,10 +98,10 @@ Module Module3
     End Function
 
     ''' <summary>
-    ''' Marks every occurrence of str in the box with a yellow background.
+    ''' Marks every occurrence of str in the box: yellow background, dark red text.
     ''' </summary>
     Public Sub RechStrInRtbx(ByVal str As String, ByVal rtbx As RichTextBox)
-        ColorStrInRtbx(str, rtbx, Color.Yellow, True)
+        ColorStrInRtbx(str, rtbx, Color.Yellow, Color.DarkRed)
     End Sub
 
     Public Sub PutRtbxStrInYellow(ByVal str As String, ByVal rtbx As RichTextBox)
@@ -109,18 +109,16 @@ Module Module3
     End Sub
 
     Public Sub PutRtbxStrInBlue(ByVal str As String, ByVal rtbx As RichTextBox)
-        ColorStrInRtbx(str, rtbx, Color.Blue, False)
+        ColorStrInRtbx(str, rtbx, Color.Empty, Color.Blue)
     End Sub
 
-    Private Sub ColorStrInRtbx(ByVal str As String, ByVal rtbx As RichTextBox, ByVal couleur As Color, ByVal enFond As Boolean)
+    Private Sub ColorStrInRtbx(ByVal str As String, ByVal rtbx As RichTextBox, ByVal fond As Color, ByVal couleur As Color)
         If str = "" Then Exit Sub
         Dim pos As Integer = rtbx.Find(str, 0, RichTextBoxFinds.None)
         Do While pos > -1
-            If enFond Then
-                rtbx.SelectionBackColor = couleur
-            Else
-                rtbx.SelectionColor = couleur
-            End If
+            rtbx.Select(pos, str.Length)
+            If Not fond.IsEmpty Then rtbx.SelectionBackColor = fond
+            rtbx.SelectionColor = couleur
             If pos + str.Length >= rtbx.TextLength Then Exit Do
             pos = rtbx.Find(str, pos + str.Length, RichTextBoxFinds.None)
         Loop
@@ -131,7 +129,11 @@ Module Module3
     ''' </summary>
     Public Sub RechFirstStrInRtbx(ByVal str As String, ByVal rtbx As RichTextBox)
         If str = "" Then Exit Sub
-        If rtbx.Find(str, 0, RichTextBoxFinds.None) > -1 Then rtbx.ScrollToCaret()
+        Dim pos As Integer = rtbx.Find(str, 0, RichTextBoxFinds.None)
+        If pos > -1 Then
+            rtbx.Select(pos, str.Length)
+            rtbx.ScrollToCaret()
+        End If
     End Sub
 
     ''' <summary>
