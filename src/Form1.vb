@@ -136,8 +136,8 @@ Public Class Form1
         frmTelech.Hide()
 
         ' This turns off the exception WinForms raises when a control is used from a thread other
-        ' than the one that created it. Code on other threads, such as the search thread started
-        ' in Button1_Click, can then reach controls without that exception.
+        ' than the one that created it. Code on other threads can then reach controls without that
+        ' exception.
         CheckForIllegalCrossThreadCalls = False
 
         ' Checked after the download, so a small screen still receives the full data set before
@@ -569,7 +569,7 @@ Public Class Form1
         ' IsBackground means this thread does not keep the process alive. The search terms reach
         ' it through SujetAChercher, AnneeAChercher and TribunalAChercher rather than through
         ' arguments.
-        aThread = New Threading.Thread(AddressOf MyForm3.RechNormale)
+        aThread = New Threading.Thread(Sub() MyForm3.Invoke(New MethodInvoker(AddressOf MyForm3.RechNormale)))
         aThread.IsBackground = True
         aThread.Start()
 

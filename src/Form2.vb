@@ -74,7 +74,7 @@ Public Class Form2
         Me.Hide()
         Dim MyForm3 As New Form3
         MyForm3.Show()
-        aThread = New Threading.Thread(AddressOf MyForm3.RechMulti)
+        aThread = New Threading.Thread(Sub() MyForm3.Invoke(New MethodInvoker(AddressOf MyForm3.RechMulti)))
         aThread.IsBackground = True
         aThread.Start()
     End Sub

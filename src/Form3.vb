@@ -1419,12 +1419,12 @@ Public Class Form3
     End Sub
 
     Private Sub BackgroundWorker2_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
-        FormatAndSlideAnnonce(fichierAnnonce)
+        Invoke(New Action(Of Object)(AddressOf FormatAndSlideAnnonce), fichierAnnonce)
     End Sub
 
     ''' <summary>
-    ''' Fills the announcement panel and slides it in. It runs on the BackgroundWorker2 thread and
-    ''' sets controls from there.
+    ''' Fills the announcement panel and slides it in. BackgroundWorker2 hands it to the form's own
+    ''' thread, which owns the controls it sets.
     ''' </summary>
     Sub FormatAndSlideAnnonce(ByVal fichier)
         Try
