@@ -52,8 +52,8 @@ Public Class FrmPrefs
 #Region "Le bouton de validation"
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            'On cache le formulaire et on retourne à lafficheur
-            Me.Hide()
+            'On ferme le formulaire et on retourne à lafficheur
+            Me.Close()
         Catch ex As Exception
             EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass FrmPrefs/Button1_Click", ex.ToString & vbCrLf & vbCrLf & WinVersion)
         End Try

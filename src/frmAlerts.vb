@@ -178,7 +178,7 @@ Public Class frmAlerts
 
 
         Cursor = Cursors.Default
-        Me.Hide()
+        Me.Close()
     End Sub
 
     ''' <summary>
