@@ -54,6 +54,7 @@ Partial Class Form2
         '
         'lbxSujets
         '
+        Me.lbxSujets.BackColor = System.Drawing.Color.White
         Me.lbxSujets.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
         Me.lbxSujets.Location = New System.Drawing.Point(20, 70)
         Me.lbxSujets.SelectionMode = System.Windows.Forms.SelectionMode.MultiSimple
