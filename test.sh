@@ -4,6 +4,6 @@ dotnet build -v q -nologo "$(dirname "$0")/tests/Tests.vbproj" >/dev/null || { d
 rm -rf "$(dirname "$0")/run"
 XUNIT=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
 source "$(dirname "$0")/stubs/env.sh"
-export HOME="$RUN/home"
+export PDF_DIR=~/PDF HOME="$RUN/home"
 mkdir -p "$HOME/Desktop"
-cd "$RUN" && mono "$XUNIT" "$ROOT/tests/bin/Debug/net48/Tests.dll" -parallel none "$@"
+cd "$RUN" && mono "$XUNIT" "$ROOT/tests/bin/Debug/net48/Tests.exe" -parallel none "$@"

@@ -1,0 +1,48 @@
+Imports System.Reflection
+''' <summary>
+''' The first start (data set downloaded, name asked and kept, lists filled) and what ends it.
+''' </summary>
+Public Class StartTests
+    <Fact>
+    Sub FirstStartDownloadsTheDataKeepsTheNameAndListsSubjectsCourtsYears()
+        Dim f1 As Form1 = Start.Program
+        Assert.Equal(10, Directory.GetFiles("C:\Windows\xlldc").Length)
+        Assert.Equal(8, Directory.GetFiles("C:\Windows\xlldc\docs").Length)
+        Assert.Contains("Please enter your name:", UI.Seen)
+        Assert.Equal("Tester1", SetUpRentenor.My.MySettings.Default.NomUser)
+        UI.Run(Sub()
+                   Assert.Equal({"محكمة التمييز", "محكمة الاستئناف"}, f1.ComboBox3.Items.Cast(Of String)())
+                   Assert.Equal(5, f1.ComboBox2.Items.Count)
+                   Assert.Equal("إيجار", f1.rtbxSujets.Lines(0))
+                   Assert.Contains("عرض خاص", f1.rtbxAnnonceCurrent.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub NameUnderFiveCharactersEndsTheProgram()
+        Assert.DoesNotContain("loaded", RunChild(Nothing, "start", "abcd"))
+        Assert.Contains("loaded", RunChild(Nothing, "start", "abcde"))
+    End Sub
+
+    <Fact>
+    Sub DemoSwitchOnTheServerEndsTheProgramAtStart()
+        Dim www As String = Path.Combine(Path.GetTempPath(), "wwwdemo")
+        My.Computer.FileSystem.CopyDirectory(Environment.GetEnvironmentVariable("ROOT") & "/stubs/www", www, True)
+        File.WriteAllText(www & "/DocsDemoC/DSBLdemoC.txt", "")
+        Dim server As Process = Process.Start("mono", """" & Environment.GetEnvironmentVariable("ROOT") & "/stubs/WebServer/bin/Debug/net48/WebServer.exe"" 8090 " & www)
+        Try
+            Threading.Thread.Sleep(1500)
+            Assert.DoesNotContain("loaded", RunChild("http://127.0.0.1:8090", "start", "Tester3"))
+        Finally
+            server.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub DownloadListRefusesPathsThatLeaveTheFolder()
+        Dim check As MethodInfo = GetType(Form1).GetMethod("IsPathInsideFolder", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Assert.True(check.Invoke(Start.Program, {"C:\Windows\xlldc", "C:\Windows\xlldc\docs\1001.idr"}))
+        Assert.False(check.Invoke(Start.Program, {"C:\Windows\xlldc", "C:\Windows\xlldc\..\evil.txt"}))
+        Assert.False(check.Invoke(Start.Program, {"C:\Windows\xlldc", "C:\Windows\xlldcX\a.txt"}))
+    End Sub
+End Class

@@ -1,0 +1,59 @@
+Imports System.Threading
+''' <summary>
+''' Runs the program's forms on one UI thread, and answers its message and input boxes: each box
+''' that opens is recorded in Seen and closed, an input box taking the next of Answers.
+''' </summary>
+Module UI
+    Public Seen As New List(Of String)
+    Public Answers As New Queue(Of String)
+    Public Pending As Action(Of Form)
+    Private host As Form
+
+    Public Sub Run(ByVal action As Action)
+        If host Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim t As New Thread(Sub()
+                                    host = New Form
+                                    Dim h = host.Handle
+                                    Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
+                                    AddHandler timer.Tick, AddressOf Answer
+                                    timer.Start()
+                                    ready.Set()
+                                    Application.Run()
+                                End Sub)
+            t.SetApartmentState(ApartmentState.STA)
+            t.IsBackground = True
+            t.Start()
+            ready.WaitOne()
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() host.Invoke(New Action(AddressOf Application.ExitThread))
+        End If
+        Dim err As Exception = Nothing
+        host.Invoke(Sub()
+                        Try
+                            action()
+                        Catch ex As Exception
+                            err = ex
+                        End Try
+                    End Sub)
+        If err IsNot Nothing Then Throw New Exception("UI", err)
+    End Sub
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Pending IsNot Nothing AndAlso f.Modal AndAlso f.GetType().Namespace = "SetUpRentenor" Then
+                Dim p As Action(Of Form) = Pending
+                Pending = Nothing
+                p(f)
+            End If
+            If f.GetType().Name = "MessageBoxForm" Then
+                Seen.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                f.Close()
+            ElseIf f.GetType() Is GetType(Form) And f IsNot host And f.Controls.OfType(Of TextBox)().Any() Then
+                Dim boutons = f.Controls.OfType(Of Button)()
+                Seen.Add(f.Controls.OfType(Of Label)().First().Text)
+                f.Controls.OfType(Of TextBox)().First().Text = If(Answers.Count > 0, Answers.Dequeue(), "")
+                boutons.First(Function(b) b.Text = "OK").PerformClick()
+            End If
+        Next
+    End Sub
+End Module
