@@ -18,8 +18,9 @@ dotnet build -v q -nologo "$ROOT/stubs/WebServer/WebServer.vbproj" >/dev/null ||
 mono "$ROOT/stubs/WebServer/bin/Debug/net48/WebServer.exe" $WEB_PORT "$ROOT/stubs/www" & HELPERS+=($!)
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:$MAIL_PORT -c aiosmtpd.handlers.Mailbox "$RUN/mail" & HELPERS+=($!)
 if [ -z "$DISPLAY" ]; then
-    Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & HELPERS+=($!)
-    export DISPLAY=:99
+    Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$RUN/display" >/dev/null 2>&1 & HELPERS+=($!)
+    while [ ! -s "$RUN/display" ]; do sleep 0.2; done
+    export DISPLAY=:$(cat "$RUN/display")
 fi
 pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E

@@ -25,6 +25,7 @@ Public Class BookmarkTests
         collBookmarks.Add("ملاحظة أولى" & separat & jocrypt("1001.idr"))
         collBookmarks.Add("ملاحظة ثانية" & separat & jocrypt("1010.idr"))
         UI.Run(Sub()
+                   Program.Enabled = True
                    Program.Show()
                    Program.cmdPrefs.PerformClick()
                End Sub)

@@ -101,6 +101,7 @@ Public Class SearchTests
     <Fact>
     Sub SearchesWithoutSubjectWithoutTermOrPastFourLevelsAreRefused()
         UI.Run(Sub()
+                   Program.Enabled = True
                    Program.Show()
                    Program.tbxChoixSujet.Text = ""
                    Program.cmdSearch.PerformClick()

@@ -44,6 +44,7 @@ Module Start
     Public Function SearchSubject(ByVal sujet As String) As Form3
         DeleteAllMomFiles()
         UI.Run(Sub()
+                   Program.Enabled = True
                    Program.Show()
                    Program.tbxChoixSujet.Text = sujet
                    Program.cmdSearch.PerformClick()

@@ -25,7 +25,7 @@ Module UI
             t.IsBackground = True
             t.Start()
             ready.WaitOne()
-            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() host.Invoke(New Action(AddressOf Application.ExitThread))
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() host.Invoke(New Action(AddressOf Quit))
         End If
         Dim err As Exception = Nothing
         host.Invoke(Sub()
@@ -38,12 +38,25 @@ Module UI
         If err IsNot Nothing Then Throw New Exception("UI", err)
     End Sub
 
+    ''' <summary>
+    ''' Ends the UI thread when the tests are done; the forms left open are not finalized, which
+    ''' under Mono would lay them out again after the display is gone.
+    ''' </summary>
+    Private Sub Quit()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            For Each c As Control In f.Controls.Find("", True).Concat({f})
+                GC.SuppressFinalize(c)
+            Next
+        Next
+        Application.ExitThread()
+    End Sub
+
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Pending IsNot Nothing AndAlso f.Modal AndAlso f.GetType().Namespace = "SetUpRentenor" Then
                 Dim p As Action(Of Form) = Pending
                 Pending = Nothing
-                p(f)
+                host.BeginInvoke(p, f)
             End If
             If f.GetType().Name = "MessageBoxForm" Then
                 Seen.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
