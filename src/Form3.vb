@@ -371,7 +371,7 @@ Public Class Form3
     Sub RechMulti()
         Try
             ' This setting is process-wide and stays off afterwards. It stops WinForms from
-            ' throwing when FormatAndSlideAnnonce, run by BackgroundWorker2, writes to controls.
+            ' throwing when code on another thread writes to controls.
             Control.CheckForIllegalCrossThreadCalls = False
             Dim Articles As Int16
             Dim strJugesMultiAChercher() As String

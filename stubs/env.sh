@@ -7,7 +7,7 @@ RUN="$ROOT/run"
 WEB_PORT=8089
 MAIL_PORT=2525
 HELPERS=()
-trap 'kill "${HELPERS[@]}" 2>/dev/null' EXIT
+trap 'kill "${HELPERS[@]}" 2>/dev/null; wait' EXIT
 
 export ROOT RUN
 mkdir -p "$RUN/C:/Windows/Temp" "$RUN/mail/new" "$RUN/mail/cur" "$RUN/mail/tmp"
@@ -18,6 +18,7 @@ dotnet build -v q -nologo "$ROOT/stubs/WebServer/WebServer.vbproj" >/dev/null ||
 mono "$ROOT/stubs/WebServer/bin/Debug/net48/WebServer.exe" $WEB_PORT "$ROOT/stubs/www" & HELPERS+=($!)
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:$MAIL_PORT -c aiosmtpd.handlers.Mailbox "$RUN/mail" & HELPERS+=($!)
 if [ -z "$DISPLAY" ]; then
+    rm -f "$RUN/display"
     Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$RUN/display" >/dev/null 2>&1 & HELPERS+=($!)
     while [ ! -s "$RUN/display" ]; do sleep 0.2; done
     export DISPLAY=:$(cat "$RUN/display")
