@@ -24,6 +24,7 @@ if [ -z "$DISPLAY" ]; then
     export DISPLAY=:$(cat "$RUN/display")
 fi
 pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
+for i in $(seq 50); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.2; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E
 lpadmin -d PDF
 
@@ -31,4 +32,6 @@ export http_proxy=http://127.0.0.1:$WEB_PORT
 export MONO_IOMAP=all
 export MONO_REGISTRY_PATH="$ROOT/stubs/registry"
 export LD_PRELOAD="$RUN/winpath.so"
-sleep 1
+for port in $WEB_PORT $MAIL_PORT; do
+    for i in $(seq 100); do (echo > /dev/tcp/127.0.0.1/$port) 2>/dev/null && break; sleep 0.2; done
+done
