@@ -16,23 +16,11 @@ Public Class Form2
     ''' </summary>
     Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            FileOpen(1, "C:\Windows\xlldc\suj.txt", OpenMode.Input)
-            Do While Not EOF(1)
-                lbxSujets.Items.Add(LineInput(1))
-            Loop
-            FileClose(1)
-            FileOpen(1, "C:\Windows\xlldc\jug.txt", OpenMode.Input)
-            Do While Not EOF(1)
-                cbxJuge.Items.Add(LineInput(1))
-            Loop
-            FileClose(1)
-            FileOpen(1, "C:\Windows\xlldc\ann.txt", OpenMode.Input)
-            Do While Not EOF(1)
-                Dim annee As String = LineInput(1)
-                cbxAnneeDepart.Items.Add(annee)
-                cbxAnneeArrivee.Items.Add(annee)
-            Loop
-            FileClose(1)
+            lbxSujets.Items.AddRange(IO.File.ReadAllLines("C:\Windows\xlldc\suj.txt", System.Text.Encoding.Default))
+            cbxJuge.Items.AddRange(IO.File.ReadAllLines("C:\Windows\xlldc\jug.txt", System.Text.Encoding.Default))
+            Dim annees() As String = IO.File.ReadAllLines("C:\Windows\xlldc\ann.txt", System.Text.Encoding.Default)
+            cbxAnneeDepart.Items.AddRange(annees)
+            cbxAnneeArrivee.Items.AddRange(annees)
 
             For Each sujet As String In Split(SujetMultiAChercher, "+")
                 If lbxSujets.Items.Contains(sujet) Then lbxSujets.SetSelected(lbxSujets.Items.IndexOf(sujet), True)
