@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Saving bookmarks from the results, the bookmarks screen, and keeping them across a restart.
 ''' </summary>
+<Collection("program")>
 Public Class BookmarkTests
     <Fact>
     Sub SavingABookmarkKeepsItsNoteRefusesADuplicateAndAShortNote()

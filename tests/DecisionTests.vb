@@ -1,11 +1,13 @@
 ''' <summary>
 ''' What Form3 does with the decision shown: print, save as PDF, open a law article.
 ''' </summary>
+<Collection("program")>
 Public Class DecisionTests
     <Fact>
     Sub PrintingALongDecisionGivesAPdfOfSeveralPagesWithItsText()
         Dim f3 As Form3 = SearchSubject("بيع")
-        Dim before As Integer = If(Directory.Exists(Environment.GetEnvironmentVariable("PDF_DIR")), Directory.GetFiles(Environment.GetEnvironmentVariable("PDF_DIR"), "*.pdf").Length, 0)
+        Dim pdfDir As String = Environment.GetEnvironmentVariable("PDF_DIR")
+        Dim before As Integer = If(Directory.Exists(pdfDir), Directory.GetFiles(pdfDir, "*.pdf").Length, 0)
         UI.Run(Sub()
                    f3.btnIncrement.PerformClick()
                    f3.btnPrint.PerformClick()
@@ -13,8 +15,8 @@ Public Class DecisionTests
         Dim printed As String = Nothing
         For i As Integer = 1 To 60
             Threading.Thread.Sleep(500)
-            If Directory.Exists(Environment.GetEnvironmentVariable("PDF_DIR")) Then
-                Dim pdfs = Directory.GetFiles(Environment.GetEnvironmentVariable("PDF_DIR"), "*.pdf").OrderBy(Function(f) File.GetLastWriteTime(f)).ToArray()
+            If Directory.Exists(pdfDir) Then
+                Dim pdfs = Directory.GetFiles(pdfDir, "*.pdf").OrderBy(Function(f) File.GetLastWriteTime(f)).ToArray()
                 If pdfs.Length > before Then
                     printed = pdfs.Last()
                     Exit For
@@ -23,9 +25,10 @@ Public Class DecisionTests
         Next
         Assert.NotNull(printed)
         Threading.Thread.Sleep(1000)
-        Assert.Contains("Pages:", Run("pdfinfo", printed))
-        Assert.DoesNotMatch("Pages:\s+1\s", Run("pdfinfo", printed))
-        Assert.Contains("20/", Run("pdftotext", """" & printed & """ -"))
+        Dim info As String = RunCommand("pdfinfo", """" & printed & """")
+        Assert.Contains("Pages:", info)
+        Assert.DoesNotMatch("Pages:\s+1\s", info)
+        Assert.Contains("20/", RunCommand("pdftotext", """" & printed & """ -"))
     End Sub
 
     <Fact>
@@ -74,11 +77,4 @@ Public Class DecisionTests
         End Try
         Assert.Equal("قانون الموجبات والعقود|المادة 12: العقد شريعة المتعاقدين." & vbCrLf & "ولا يعدل إلا باتفاقهما.", shown)
     End Sub
-
-    Private Function Run(ByVal command As String, ByVal args As String) As String
-        Dim info As New ProcessStartInfo(command, args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(info)
-            Return p.StandardOutput.ReadToEnd()
-        End Using
-    End Function
 End Class

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The dialogs Form1 opens: alerts, help, preferences, detailed search; and the mails to the vendor.
 ''' </summary>
+<Collection("program")>
 Public Class DialogTests
     Private ReadOnly alertsFile As String = My.Computer.FileSystem.SpecialDirectories.Desktop & "/Fennotra/Alerts.txt"
 

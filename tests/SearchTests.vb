@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Form1's subject list and search, Form3's paging and search within results.
 ''' </summary>
+<Collection("program")>
 Public Class SearchTests
     <Fact>
     Sub TypingInTheSubjectBoxNarrowsTheListAndMarksTheText()

@@ -57,7 +57,15 @@ Module Start
     ''' Starts the tests' own exe as a separate process (see Child) and returns what it printed.
     ''' </summary>
     Public Function RunChild(ByVal proxy As String, ParamArray args() As String) As String
-        Dim info As New ProcessStartInfo("mono", """" & Environment.GetEnvironmentVariable("ROOT") & "/tests/bin/Debug/net48/Tests.exe"" " & String.Join(" ", args)) With {
+        Return RunCommand("mono", """" & Environment.GetEnvironmentVariable("ROOT") & "/tests/bin/Debug/net48/Tests.exe"" " & String.Join(" ", args), proxy)
+    End Function
+
+    ''' <summary>
+    ''' Runs a command from the run folder, with http_proxy set to proxy when given, and returns
+    ''' what it printed.
+    ''' </summary>
+    Public Function RunCommand(ByVal command As String, ByVal args As String, Optional ByVal proxy As String = Nothing) As String
+        Dim info As New ProcessStartInfo(command, args) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = Environment.GetEnvironmentVariable("RUN")}
         If proxy IsNot Nothing Then info.EnvironmentVariables("http_proxy") = proxy
         Using child As Process = Process.Start(info)
@@ -94,3 +102,20 @@ Module Start
         Return Text.Encoding.UTF8.GetString(bytes.ToArray())
     End Function
 End Module
+
+''' <summary>
+''' All test classes share the one program started in the test process; when they are done,
+''' Ending stops its UI thread.
+''' </summary>
+<CollectionDefinition("program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of Ending)
+End Class
+
+Public Class Ending
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UI.Quit()
+    End Sub
+End Class

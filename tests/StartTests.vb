@@ -2,6 +2,7 @@ Imports System.Reflection
 ''' <summary>
 ''' The first start (data set downloaded, name asked and kept, lists filled) and what ends it.
 ''' </summary>
+<Collection("program")>
 Public Class StartTests
     <Fact>
     Sub FirstStartDownloadsTheDataKeepsTheNameAndListsSubjectsCourtsYears()

@@ -8,6 +8,7 @@ Module UI
     Public Answers As New Queue(Of String)
     Public Pending As Action(Of Form)
     Private host As Form
+    Private ReadOnly shown As New HashSet(Of Form)
 
     Public Sub Run(ByVal action As Action)
         If host Is Nothing Then
@@ -25,7 +26,6 @@ Module UI
             t.IsBackground = True
             t.Start()
             ready.WaitOne()
-            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() host.Invoke(New Action(AddressOf Quit))
         End If
         Dim err As Exception = Nothing
         host.Invoke(Sub()
@@ -39,20 +39,33 @@ Module UI
     End Sub
 
     ''' <summary>
-    ''' Ends the UI thread when the tests are done; the forms left open are not finalized, which
-    ''' under Mono would lay them out again after the display is gone.
+    ''' Ends the UI thread when the tests are done (see Ending). The forms that were shown, message
+    ''' boxes included, are kept from being finalized, and the others are finalized now, while the
+    ''' display is there:
+    ''' under Mono a form finalized at unload lays itself out again and ends the run with an error.
     ''' </summary>
-    Private Sub Quit()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            For Each c As Control In f.Controls.Find("", True).Concat({f})
-                GC.SuppressFinalize(c)
-            Next
+    Public Sub Quit()
+        If host Is Nothing Then Exit Sub
+        Run(Sub()
+                For Each f As Form In shown.Concat(Application.OpenForms.Cast(Of Form))
+                    KeepFromFinalizer(f)
+                Next
+            End Sub)
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        host.Invoke(New Action(AddressOf Application.ExitThread))
+    End Sub
+
+    Private Sub KeepFromFinalizer(ByVal c As Control)
+        GC.SuppressFinalize(c)
+        For Each child As Control In c.Controls
+            KeepFromFinalizer(child)
         Next
-        Application.ExitThread()
     End Sub
 
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            shown.Add(f)
             If Pending IsNot Nothing AndAlso f.Modal AndAlso f.GetType().Namespace = "SetUpRentenor" Then
                 Dim p As Action(Of Form) = Pending
                 Pending = Nothing
