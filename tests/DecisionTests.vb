@@ -4,12 +4,14 @@
 <Collection("program")>
 Public Class DecisionTests
     <Fact>
-    Sub PrintingALongDecisionGivesAPdfOfSeveralPagesWithItsText()
+    Sub PrintingALongDecisionPutsAllItsWordsInsideTheMarginsOverFullPages()
         Dim f3 As Form3 = SearchSubject("بيع")
         Dim pdfDir As String = Environment.GetEnvironmentVariable("PDF_DIR")
         Dim before As Integer = If(Directory.Exists(pdfDir), Directory.GetFiles(pdfDir, "*.pdf").Length, 0)
+        Dim decision As String = Nothing
         UI.Run(Sub()
                    f3.btnIncrement.PerformClick()
+                   decision = f3.rtbxFullTextArret.Text
                    f3.btnPrint.PerformClick()
                End Sub)
         Dim printed As String = Nothing
@@ -25,10 +27,15 @@ Public Class DecisionTests
         Next
         Assert.NotNull(printed)
         Threading.Thread.Sleep(1000)
-        Dim info As String = RunCommand("pdfinfo", """" & printed & """")
-        Assert.Contains("Pages:", info)
-        Assert.DoesNotMatch("Pages:\s+1\s", info)
-        Assert.Contains("20/", RunCommand("pdftotext", """" & printed & """ -"))
+        ' pdftotext garbles the Arabic letters of cups-pdf's fonts, but not where the words stand; the
+        ' margins are 72 to 523.4 points across, a glyph's box may pass them by a point.
+        Dim pages = Text.RegularExpressions.Regex.Split(RunCommand("pdftotext", "-bbox """ & printed & """ -"), "<page ").Skip(1)
+        Dim words = pages.Select(Function(p) Text.RegularExpressions.Regex.Matches(p, "<word xMin=""([\d.]+)"" yMin=""[\d.]+"" xMax=""([\d.]+)""").Cast(Of Text.RegularExpressions.Match)().ToList()).ToList()
+        Assert.True(words.Count > 1)
+        Assert.All(words, Sub(w) Assert.True(w.Count >= 3, "a page with " & w.Count & " words"))
+        Assert.All(words.SelectMany(Function(w) w), Sub(m) Assert.True(Val(m.Groups(1).Value) >= 71 And Val(m.Groups(2).Value) <= 524.4, m.Value))
+        Dim printedWords As Integer = words.Sum(Function(w) w.Count)
+        Assert.True(printedWords >= 0.9 * decision.Split({" "c, vbLf}, StringSplitOptions.RemoveEmptyEntries).Length, printedWords & " words printed")
     End Sub
 
     <Fact>
