@@ -1317,7 +1317,8 @@ Public Class Form3
     ''' Keeps item 0 (the base search) and removes the rest from the end; with 4 items, indexes 3, 2
     ''' and 1 go. SetSelected(0) then reloads the base file through
     ''' lbxBahsDimn_SelectedIndexChanged, refilling the fields cleared here. With an empty list,
-    ''' SetSelected throws and the Catch reports it.
+    ''' SetSelected throws and the Catch reports it. The selection is cleared first, so that
+    ''' SetSelected(0) changes it, and raises the event, even when item 0 was chosen.
     ''' </summary>
     Private Sub DeleteStartingHereToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteStartingHereToolStripMenuItem.Click
         Try
@@ -1332,6 +1333,7 @@ Public Class Form3
             lblElementsRecherche.Text = ""
             lblNbrArretsTrouves.Text = ""
             tbxBahsDimn.Text = ""
+            lbxBahsDimn.ClearSelected()
             lbxBahsDimn.SetSelected(0, True)
             Me.Cursor = Cursors.Default
         Catch ex As Exception

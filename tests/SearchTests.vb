@@ -96,6 +96,13 @@ Public Class SearchTests
                    f3.btnDeleteSubTopics.PerformClick()
                    Assert.Equal(1, f3.lbxBahsDimn.Items.Count)
                    Assert.Equal("3", f3.lblCiffreArretsTotaux.Text)
+                   f3.tbxBahsDimn.Text = "تعويض"
+                   f3.btnBahsDimn.PerformClick()
+                   f3.lbxBahsDimn.SelectedIndex = 0
+                   f3.btnDeleteSubTopics.PerformClick()
+                   Assert.Equal(1, f3.lbxBahsDimn.Items.Count)
+                   Assert.Equal("3", f3.lblCiffreArretsTotaux.Text)
+                   Assert.Contains("فسخ عقد الإيجار", f3.rtbxFullTextArret.Text)
                End Sub)
     End Sub
 
