@@ -105,7 +105,8 @@ End Module
 
 ''' <summary>
 ''' All test classes share the one program started in the test process; when they are done,
-''' Ending stops its UI thread.
+''' Ending removes the result files of the last search, as the program does when it ends, and stops
+''' its UI thread.
 ''' </summary>
 <CollectionDefinition("program")>
 Public Class ProgramCollection
@@ -116,6 +117,7 @@ Public Class Ending
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        DeleteAllMomFiles()
         UI.Quit()
     End Sub
 End Class
