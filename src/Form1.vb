@@ -338,10 +338,8 @@ Public Class Form1
             FileOpen(1, "C:\WINDOWS\Temp\dtsnq543D.txt", OpenMode.Input)
             Dim sSumLine As String = String.Empty
             While Not EOF(1)
-                ' Input reads comma- or line-delimited fields, not whole lines. A comma inside a
-                ' record splits it into two entries and shifts the 8-entry stride used by the
-                ' generation routines below.
-                Input(1, sSumLine)
+                ' One entry a line, read whole, so a comma inside a heading stays in its entry.
+                sSumLine = LineInput(1)
                 collSumFile.Add(sSumLine)
             End While
             FileClose(1)

@@ -81,13 +81,14 @@ Public Class Form3
                 Dim numero_line_FDR As String
                 Dim compteur As Int16
                 Dim TnR As String
-                ' Each record is three fields read with Input. File number 1 is also used by the
-                ' other readers on this form and by FormatAndSlideAnnonce.
+                ' Each record is three lines, read whole, since a heading may hold a comma. File
+                ' number 1 is also used by the other readers on this form and by
+                ' FormatAndSlideAnnonce.
                 FileOpen(1, FileDeResultats, OpenMode.Input)
                 Do Until EOF(1)
-                    Input(1, titre_line_FDR)
-                    Input(1, restre_line_FDR)
-                    Input(1, numero_line_FDR)
+                    titre_line_FDR = LineInput(1)
+                    restre_line_FDR = LineInput(1)
+                    numero_line_FDR = LineInput(1)
                     compteur = compteur + 1
                     If compteur = CptrResultats Then
                         ' "---" in the heading marks a line break.
@@ -145,9 +146,9 @@ Public Class Form3
                 Dim TnR As String
                 FileOpen(1, FileDeResultats, OpenMode.Input)
                 Do Until EOF(1)
-                    Input(1, titre_line_FDR)
-                    Input(1, restre_line_FDR)
-                    Input(1, numero_line_FDR)
+                    titre_line_FDR = LineInput(1)
+                    restre_line_FDR = LineInput(1)
+                    numero_line_FDR = LineInput(1)
                     compteur = compteur + 1
                     If compteur = CptrResultats Then
                         TnR = Replace(titre_line_FDR, "---", vbNewLine)
@@ -740,9 +741,9 @@ Public Class Form3
             ' already holds.
             FileOpen(2, FileDeResultats, OpenMode.Append)
             Do Until EOF(1)
-                Input(1, titre_line_ToSearch)
-                Input(1, numero_line_ToSearch)
-                Input(1, arret_crypted_ToSearch)
+                titre_line_ToSearch = LineInput(1)
+                numero_line_ToSearch = LineInput(1)
+                arret_crypted_ToSearch = LineInput(1)
                 ' The metadata is tested first, and the document file is read only when that test
                 ' fails. Like treats "*", "?", "#" and "[" in the term as patterns, and Option
                 ' Compare Text ignores case.
@@ -1151,9 +1152,9 @@ Public Class Form3
             Dim arret_crypted_ToSearch As String
             FileOpen(1, FileDeResultats, OpenMode.Input)
             Do Until EOF(1)
-                Input(1, titre_line_ToSearch)
-                Input(1, numero_line_ToSearch)
-                Input(1, arret_crypted_ToSearch)
+                titre_line_ToSearch = LineInput(1)
+                numero_line_ToSearch = LineInput(1)
+                arret_crypted_ToSearch = LineInput(1)
                 cptrResEnC = cptrResEnC + 1
                 gbxBahsDimn.Text = cptrResEnC.ToString
                 gbxBahsDimn.Refresh()

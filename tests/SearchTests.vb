@@ -69,6 +69,7 @@ Public Class SearchTests
                        UI.Run(Sub() steps.Add(f3.tbxCiffreArretDisplayed.Text & Split(f3.rtbxBoldArret.Text, vbLf)(1)))
                    End Sub
         page(Sub() f3.btnIncrement.PerformClick())
+        UI.Run(Sub() Assert.EndsWith("سقف المأجور، وإلزامه بالإصلاح", f3.rtbxBoldArret.Text))
         page(Sub() Raise(f3, "Form3_KeyDown", f3, New KeyEventArgs(Keys.Right)))
         page(Sub() Raise(f3, "Form3_KeyDown", f3, New KeyEventArgs(Keys.Right)))
         page(Sub() f3.btnDecrement.PerformClick())
