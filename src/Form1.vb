@@ -706,7 +706,8 @@ Public Class Form1
                 FileOpen(1, annonceCurrentPahtFile, OpenMode.Input)
 
                 ' Same layout as CurrentAnnonce.txt, with the body from the seventh line on. Fewer
-                ' than six lines makes LineInput raise, and that error is swallowed below.
+                ' than six lines makes LineInput raise; the file is closed and the error swallowed
+                ' below.
                 Dim allignemntOp As String = LineInput(1)
 
                 Dim textAOmettre As String = LineInput(1)
@@ -757,6 +758,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
+            FileClose(1)
             'Do Nothing because this is just a little annoucement at the bottom. It does not present the same weight as the current annoucement
         End Try
     End Sub
@@ -852,6 +854,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
+            FileClose(1)
             EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass LoadAndFormatCurrentAnnonce", ex.ToString & vbCrLf & vbCrLf & WinVersion)
         End Try
     End Sub

@@ -61,6 +61,23 @@ Module Start
     End Function
 
     ''' <summary>
+    ''' Starts the program in a child as a first start answering name, against a web server on port
+    ''' that serves a copy of the server's files as change leaves them, and returns what it printed.
+    ''' </summary>
+    Public Function StartChildOnChangedServer(ByVal port As Integer, ByVal change As Action(Of String), ByVal name As String) As String
+        Dim www As String = Path.Combine(Path.GetTempPath(), "www" & port)
+        My.Computer.FileSystem.CopyDirectory(Environment.GetEnvironmentVariable("ROOT") & "/stubs/www", www, True)
+        change(www)
+        Dim server As Process = Process.Start("mono", """" & Environment.GetEnvironmentVariable("ROOT") & "/stubs/WebServer/bin/Debug/net48/WebServer.exe"" " & port & " " & www)
+        Try
+            Threading.Thread.Sleep(1500)
+            Return RunChild("http://127.0.0.1:" & port, "start", name)
+        Finally
+            server.Kill()
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Runs a command from the run folder, with http_proxy set to proxy when given, and returns
     ''' what it printed.
     ''' </summary>

@@ -27,15 +27,18 @@ Public Class StartTests
 
     <Fact>
     Sub DemoSwitchOnTheServerEndsTheProgramAtStart()
-        Dim www As String = Path.Combine(Path.GetTempPath(), "wwwdemo")
-        My.Computer.FileSystem.CopyDirectory(Environment.GetEnvironmentVariable("ROOT") & "/stubs/www", www, True)
-        File.WriteAllText(www & "/DocsDemoC/DSBLdemoC.txt", "")
-        Dim server As Process = Process.Start("mono", """" & Environment.GetEnvironmentVariable("ROOT") & "/stubs/WebServer/bin/Debug/net48/WebServer.exe"" 8090 " & www)
+        Assert.DoesNotContain("loaded", StartChildOnChangedServer(8090, Sub(www) File.WriteAllText(www & "/DocsDemoC/DSBLdemoC.txt", ""), "Tester3"))
+    End Sub
+
+    <Fact>
+    Sub AnnouncementsOfFewerThanSixLinesLeaveTheStartAndItsListsWhole()
+        Dim shortAnnouncement As String = "R" & vbCrLf & "عرض خاص" & vbCrLf
+        Dim downloaded As String = Path.Combine(Path.GetTempPath(), "CurrentAnnonce.txt")
+        File.WriteAllText(downloaded, shortAnnouncement)
         Try
-            Threading.Thread.Sleep(1500)
-            Assert.DoesNotContain("loaded", RunChild("http://127.0.0.1:8090", "start", "Tester3"))
+            Assert.Contains("loaded, 2 courts", StartChildOnChangedServer(8091, Sub(www) File.WriteAllText(www & "/rentenor/CurrentAnnonce.txt", shortAnnouncement), "Tester4"))
         Finally
-            server.Kill()
+            File.Copy(Environment.GetEnvironmentVariable("ROOT") & "/stubs/www/rentenor/CurrentAnnonce.txt", downloaded, True)
         End Try
     End Sub
 
