@@ -398,12 +398,15 @@ Public Class Form3
                     Dim numero As String = collSumFile(i + 2)
                     Dim arret_crypted As String = collSumFile(i + 3)
                     Dim ligneVide As String
-                    If restre_line_FDR Like "*@" & JugeAChercher & "@*" Then
+                    ' Each pass keeps the judge's decisions on its subject (any subject when none was
+                    ' chosen); LISTE_Mono keeps a decision on two chosen subjects from being
+                    ' written twice.
+                    If (strJugesMultiAChercher(nJuge) = "" Or titre_line_FDR Like "*@" & strJugesMultiAChercher(nJuge) & "@*") And restre_line_FDR Like "*@" & JugeAChercher & "@*" And Not LISTE_Mono.Contains("@" & jodecrypt(arret_crypted)) Then
                         Articles = Articles + 1
                         lblMin.Text = "عدد الأحكام:"
                         lblCiffreArretsTotaux.Text = Articles.ToString
                         lblCiffreArretsTotaux.Refresh()
-                        LISTE_Mono &= jodecrypt(arret_crypted)
+                        LISTE_Mono &= "@" & jodecrypt(arret_crypted)
                         PrintLine(2, numero)
                         PrintLine(2, ligneVide)
                         PrintLine(2, arret_crypted)

@@ -99,20 +99,22 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Sub DetailedSearchFindsTheJudgesDecisionsAndKeepsOrResetsTheCriteria()
+    Sub DetailedSearchFindsTheJudgesDecisionsOnTheSubjectsOnceAndKeepsOrResetsTheCriteria()
         Dim kept As String = Nothing
         Dim cleared As String = Nothing
         InDialog(Program.cmdRechDet, Sub(f)
                                          Dim f2 As Form2 = f
                                          f2.lbxSujets.SetSelected(1, True)
-                                         f2.cbxJuge.Text = "سليم عبود"
+                                         f2.lbxSujets.SetSelected(2, True)
+                                         f2.cbxJuge.Text = "ميشال طعمة"
                                          f2.cmdSearch.PerformClick()
                                      End Sub)
         aThread.Join()
         Dim f3 As Form3 = Newest(Of Form3)()
         UI.Run(Sub()
-                   Assert.Equal("3", f3.lblCiffreArretsTotaux.Text)
-                   Assert.Contains("عمل - سليم عبود", f3.lblElementsRecherche.Text)
+                   Assert.Equal("1", f3.lblCiffreArretsTotaux.Text)
+                   Assert.Contains("القرار رقم 31", f3.rtbxBoldArret.Text)
+                   Assert.Contains("عمل+شركات - ميشال طعمة", f3.lblElementsRecherche.Text)
                End Sub)
         UI.Pending = Sub(f)
                          Dim f2 As Form2 = f
@@ -124,7 +126,7 @@ Public Class DialogTests
                      End Sub
         UI.Run(Sub() f3.btnRetour.PerformClick())
         aThread.Join()
-        Assert.Equal("سليم عبود|عمل", kept)
+        Assert.Equal("ميشال طعمة|عمل", kept)
         Assert.Equal("الرجاء إختيار قاض على الأقل", UI.Seen.Last())
         InDialog(Program.cmdRechDet, Sub(f)
                                          Dim f2 As Form2 = f
