@@ -1052,13 +1052,9 @@ Public Class Form3
             ' Any failure, including Word being absent, shows the same message.
             MsgBox("This feature needs MS Word with PDF installed.", MsgBoxStyle.OkOnly, "Rentenor")
         Finally
-            ' Runs after success or failure. It ends every process named WINWORD, not only the one
-            ' started here. The document is never saved or closed through Word.
-            Dim aProcess() As Process = Process.GetProcessesByName("WINWORD")
-            Dim aprocess2 As Process
-            For Each aprocess2 In aProcess
-                aprocess2.Kill()
-            Next
+            ' Runs after success or failure. It quits only the Word started here, without saving
+            ' its document, and leaves the user's other Word documents open.
+            If wordApp IsNot Nothing Then wordApp.Quit(False)
         End Try
 
     End Sub

@@ -39,8 +39,11 @@ Public Class DecisionTests
     End Sub
 
     <Fact>
-    Sub OpenAsPdfWritesTheDecisionTextOnTheDesktop()
+    Sub OpenAsPdfWritesTheDecisionTextOnTheDesktopAndLeavesOtherWordProcessesRunning()
         Dim f3 As Form3 = SearchSubject("إيجار")
+        Dim winword As String = Path.Combine(Path.GetTempPath(), "WINWORD")
+        File.Copy("/bin/sleep", winword, True)
+        Dim otherWord As Process = Process.Start(winword, "60")
         Dim desktop As String = My.Computer.FileSystem.SpecialDirectories.Desktop
         For Each old As String In Directory.GetFiles(desktop, "Rentenor *.pdf")
             File.Delete(old)
@@ -51,6 +54,8 @@ Public Class DecisionTests
                    f3.btnSaveAsPdf.PerformClick()
                End Sub)
         Assert.Equal(text, File.ReadAllText(Directory.GetFiles(desktop, "Rentenor *.pdf").Single()))
+        Assert.False(otherWord.WaitForExit(2000))
+        otherWord.Kill()
     End Sub
 
     <Fact>

@@ -34,7 +34,7 @@ Namespace Microsoft.Office.Interop.Word
 
         Public ReadOnly Property Documents As New Documents
 
-        Public Sub Quit()
+        Public Sub Quit(Optional ByVal SaveChanges As Object = Nothing)
         End Sub
     End Class
 
