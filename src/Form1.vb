@@ -135,11 +135,6 @@ Public Class Form1
 
         frmTelech.Hide()
 
-        ' This turns off the exception WinForms raises when a control is used from a thread other
-        ' than the one that created it. Code on other threads can then reach controls without that
-        ' exception.
-        CheckForIllegalCrossThreadCalls = False
-
         ' Checked after the download, so a small screen still receives the full data set before
         ' the program exits.
         If Screen.PrimaryScreen.Bounds.Height < 768 Then

@@ -371,9 +371,6 @@ Public Class Form3
 
     Sub RechMulti()
         Try
-            ' This setting is process-wide and stays off afterwards. It stops WinForms from
-            ' throwing when code on another thread writes to controls.
-            Control.CheckForIllegalCrossThreadCalls = False
             Dim Articles As Int16
             Dim strJugesMultiAChercher() As String
             lblElementsRecherche.Text = "...... Searching ......"
@@ -1508,7 +1505,7 @@ Public Class Form3
 
     ''' <summary>
     ''' Starts left of the panel and moves right one pixel per step for 208 steps. The box ends at
-    ''' −204 + 208 = 4 and the button at 6. The loop runs on the worker thread.
+    ''' −204 + 208 = 4 and the button at 6. The loop runs on the form's own thread.
     ''' </summary>
     Sub SlideAnnonceForm3()
         rtbxAnnonce.Left = -204
