@@ -123,8 +123,10 @@ Public Class Form3
                         Exit Do
                     End If
                 Loop
+                FileClose(1)
             End If
         Catch ex As Exception
+            FileClose(1)
             EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass btnIncrement_Click", ex.ToString & vbCrLf & vbCrLf & WinVersion)
         End Try
     End Sub
@@ -175,8 +177,10 @@ Public Class Form3
                         Exit Do
                     End If
                 Loop
+                FileClose(1)
             End If
         Catch ex As Exception
+            FileClose(1)
             EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass btnDecrement_Click", ex.ToString & vbCrLf & vbCrLf & WinVersion)
         End Try
     End Sub
@@ -862,6 +866,7 @@ Public Class Form3
                 lbxBahsDimn.SetSelected(lbxBahsDimn.Items.Count - 1, True)
             End If
         Catch ex As Exception
+            FileClose(1, 2)
             EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass BtnBahsDimn_Click", ex.ToString & vbCrLf & vbCrLf & WinVersion)
         End Try
     End Sub

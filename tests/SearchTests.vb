@@ -84,6 +84,8 @@ Public Class SearchTests
     Sub SearchWithinResultsAddsALevelShowsItAndDeletingGoesBackToTheBase()
         Dim f3 As Form3 = SearchSubject("إيجار")
         UI.Run(Sub()
+                   f3.tbxBahsDimn.Text = "[تعويض"
+                   f3.btnBahsDimn.PerformClick()
                    f3.tbxBahsDimn.Text = "تعويض"
                    f3.btnBahsDimn.PerformClick()
                    Assert.Equal(2, f3.lbxBahsDimn.Items.Count)
