@@ -597,7 +597,7 @@ Public Class Form3
                                     If loimarkaz = "التجارة البحرية" Then
                                         IsTELEcoLoi = True
                                     End If
-                                    CollLoisMarkaz.Add(Pos & "@" & loimarkaz)
+                                    CollLoisMarkaz.Add(Format(Pos, "000") & "@" & loimarkaz)
                                 End If
                             Next
                         Next
@@ -605,8 +605,8 @@ Public Class Form3
                             If IsTELEcoLoi = True Then
                                 LOI_LawArticle = "التجارة البحرية"
                             Else
-                                ' Otherwise the "position@law" strings are sorted as strings, and
-                                ' the law of the first one is taken.
+                                ' Otherwise the "position@law" strings, the position padded to
+                                ' three digits, are sorted, and the law of the nearest is taken.
                                 CollLoisMarkaz.Sort()
                                 Dim strTabColSort() As String = Split(CollLoisMarkaz.Item(0), "@")
                                 LOI_LawArticle = strTabColSort(1)

@@ -69,17 +69,25 @@ Public Class DecisionTests
                           End Sub
         doubleClick()
         Assert.StartsWith("قراءة نص هذه المادة مخصّص للمشتركين بفهرس التشريع", UI.Seen.Last())
-        Dim shown As String = Nothing
-        UI.Pending = Sub(f)
-                         Dim article As FrmLawArticle = f
-                         shown = article.lblLoiEtNumero.Text & "|" & article.rtbxTexteArticle.Text
-                         f.Close()
-                     End Sub
+        Dim shown As New List(Of String)
+        Dim showArticle = Sub(f As Form)
+                              Dim article As FrmLawArticle = f
+                              shown.Add(article.lblLoiEtNumero.Text & "|" & article.rtbxTexteArticle.Text)
+                              f.Close()
+                          End Sub
         isAboT = True
         isAboT2 = True
         collDeclinaisons.Add("الموجبات والعقود@قانون الموجبات")
         miam.AddRange({"ووو" & "الموجبات والعقود", "المادة 12: العقد شريعة المتعاقدين.", "ولا يعدل إلا باتفاقهما.", "المادة 13: نص آخر."})
         Try
+            UI.Pending = showArticle
+            doubleClick()
+            ' The nearest law is taken, here one found 4 characters after the number before one 38 after.
+            collDeclinaisons.Clear()
+            miam.Clear()
+            collDeclinaisons.AddRange({"أصول المحاكمات المدنية@المحكمة", "الموجبات و العقود@قانون الموجبات"})
+            miam.AddRange({"ووو" & "أصول المحاكمات المدنية", "المادة 12: نص آخر.", "ووو" & "الموجبات و العقود", "المادة 12: العقد شريعة المتعاقدين."})
+            UI.Pending = showArticle
             doubleClick()
         Finally
             isAboT = False
@@ -87,6 +95,7 @@ Public Class DecisionTests
             collDeclinaisons.Clear()
             miam.Clear()
         End Try
-        Assert.Equal("قانون الموجبات والعقود|المادة 12: العقد شريعة المتعاقدين." & vbCrLf & "ولا يعدل إلا باتفاقهما.", shown)
+        Assert.Equal({"قانون الموجبات والعقود|المادة 12: العقد شريعة المتعاقدين." & vbCrLf & "ولا يعدل إلا باتفاقهما.",
+                      "قانون الموجبات و العقود|المادة 12: العقد شريعة المتعاقدين."}, shown)
     End Sub
 End Class
