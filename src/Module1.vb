@@ -39,6 +39,7 @@ Module Module1
     ByVal PathFileCrypte As String)
         On Error Resume Next
         FileOpen(1, PathFileACrypter, OpenMode.Input)
+        If Err.Number <> 0 Then Exit Sub
         FileOpen(2, PathFileCrypte, OpenMode.Append)
 
         Dim index As Long
@@ -114,6 +115,7 @@ Module Module1
 
             MsgBox(index & " items have been decrypted")
         Catch ex As Exception
+            FileClose(1, 2)
             EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass FileDecrypt", ex.ToString & vbCrLf & vbCrLf & WinVersion)
         End Try
     End Sub
@@ -125,6 +127,8 @@ Module Module1
         Dim fich As String = "C:\Windows\xlldc\suj.txt"
 
         FileOpen(1, fich, OpenMode.Input)
+        ' Under Resume Next a failed EOF test would go on into the loop and never leave it.
+        If Err.Number <> 0 Then Exit Function
 
         Do Until EOF(1)
             ligne = LineInput(1)
@@ -314,6 +318,7 @@ Module Module2
 
             Dim decrypt_stream As StreamReader = New StreamReader(st, New UnicodeEncoding)
             Dim f As String = decrypt_stream.ReadToEnd
+            decrypt_stream.Close()
             MsgBox(f)
         End Sub
     End Class
