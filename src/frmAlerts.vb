@@ -126,6 +126,7 @@ Public Class frmAlerts
     Private Sub tbxAlert1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxAlert1.Leave
         Dim s As String
 
+        sender.text = Trim(Replace(sender.text, "@", ""))
         s = sender.text
         If Me.tbxAlert2.Text = s Or Me.tbxAlert3.Text = s Or Me.tbxAlert4.Text = s Or Me.tbxAlert5.Text = s Then
             tbxAlert1.Text = ""
@@ -192,8 +193,7 @@ Public Class frmAlerts
 
         Try
             If tbxAlert1.Text <> "" Then
-                ' Trimming happens here, after the Leave length checks, so the stored text has no
-                ' outer spaces.
+                ' The Leave checks have trimmed the text already and taken out any pasted "@".
                 tbxAlert1.Text = tbxAlert1.Text.Trim()
                 If collSujets.Contains(tbxAlert1.Text) Then
                     suj = suj & "@" & tbxAlert1.Text
@@ -327,6 +327,7 @@ Public Class frmAlerts
     Private Sub tbxAlert2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxAlert2.Leave
         Dim s As String
 
+        sender.text = Trim(Replace(sender.text, "@", ""))
         s = sender.text
         If Me.tbxAlert1.Text = s Or Me.tbxAlert3.Text = s Or Me.tbxAlert4.Text = s Or Me.tbxAlert5.Text = s Then
             tbxAlert2.Text = ""
@@ -367,6 +368,7 @@ Public Class frmAlerts
     Private Sub tbxAlert3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxAlert3.Leave
         Dim s As String
 
+        sender.text = Trim(Replace(sender.text, "@", ""))
         s = sender.text
         If Me.tbxAlert1.Text = s Or Me.tbxAlert2.Text = s Or Me.tbxAlert4.Text = s Or Me.tbxAlert5.Text = s Then
             tbxAlert3.Text = ""
@@ -407,6 +409,7 @@ Public Class frmAlerts
     Private Sub tbxAlert4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxAlert4.Leave
         Dim s As String
 
+        sender.text = Trim(Replace(sender.text, "@", ""))
         s = sender.text
         If Me.tbxAlert2.Text = s Or Me.tbxAlert3.Text = s Or Me.tbxAlert1.Text = s Or Me.tbxAlert5.Text = s Then
             tbxAlert4.Text = ""
@@ -447,6 +450,7 @@ Public Class frmAlerts
     Private Sub tbxAlert5_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxAlert5.Leave
         Dim s As String
 
+        sender.text = Trim(Replace(sender.text, "@", ""))
         s = sender.text
         If Me.tbxAlert2.Text = s Or Me.tbxAlert3.Text = s Or Me.tbxAlert4.Text = s Or Me.tbxAlert1.Text = s Then
             tbxAlert5.Text = ""
