@@ -194,14 +194,14 @@ Public Class FrmPrefs
             'Il faut choisir le numéro d'envoi
             If tbxNumEnvoi.Text <> "" Then
                 numEnvoi = tbxNumEnvoi.Text
+                filenpth = Directory.GetFiles(folder + "\" + "ftidrMOM")
                 ' Append mode means running this twice for the same envoi number writes the list
                 ' twice.
                 FileOpen(1, folder + "\" + "lldcFileList " + numEnvoi + ".idr", OpenMode.Append)
-                filenpth = Directory.GetFiles(folder + "\" + "ftidrMOM")
                 For File1 = 0 To UBound(filenpth)
-                    ' Every path returned here includes the ftidrMOM folder name, so this pattern
-                    ' is tested against the whole path and not only the file name.
-                    If filenpth(File1) Like "*idr*" Then
+                    ' The pattern is tested against the whole path, so it asks for the .idr
+                    ' ending that the ftidrMOM folder name does not have.
+                    If filenpth(File1) Like "*.idr" Then
                         ap = InStrRev(filenpth(File1), "\")
                         filenm = Mid(filenpth(File1), ap + 1)
                         ' The .idr extension is stripped from listed files, e.g. "abc 12.idr"

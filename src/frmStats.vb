@@ -150,7 +150,7 @@ Public Class frmStats
 			If fso.fileexists(FTIOpath) Then
 				CountfileExistsOK += 1
 			Else
-				MsgBox("record # " & CountfileExistsOK & " missing" & ligne8)
+				MsgBox("record # " & CountRecordDocs & " missing" & ligne8)
 			End If
 		Loop
 		FileClose(1)
@@ -399,7 +399,7 @@ Public Class frmStats
 				Dim Counter, slashplace As Integer
 				FileDirArray = Directory.GetFiles(DeskTopFolderPath & "\ftidrMOM")
 				For Counter = 0 To UBound(FileDirArray)
-					If FileDirArray(Counter) Like "*idr*" Then
+					If FileDirArray(Counter) Like "*.idr" Then
 						slashplace = InStrRev(FileDirArray(Counter), "\")
 						' For example, "...\ftidrMOM\1234.idr" becomes "1234". Replace removes
 						' every ".idr" in the name, not only the extension.

@@ -88,7 +88,7 @@
 		'
 		Me.lblAdadlAlMawadih.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
 		Me.lblAdadlAlMawadih.ForeColor = System.Drawing.Color.LemonChiffon
-		Me.lblAdadlAlMawadih.Location = New System.Drawing.Point(16, 112)
+		Me.lblAdadlAlMawadih.Location = New System.Drawing.Point(8, 128)
 		Me.lblAdadlAlMawadih.Name = "lblAdadlAlMawadih"
 		Me.lblAdadlAlMawadih.Size = New System.Drawing.Size(200, 24)
 		Me.lblAdadlAlMawadih.TabIndex = 4
