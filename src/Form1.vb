@@ -666,9 +666,8 @@ Public Class Form1
             rtbxSujets.Clear()
 
             For Each liner In coll
-                ' tbxChoixSujet.Text is used as a Like pattern, so *, ?, # and [ in it act as
-                ' wildcards. An unclosed "[" raises and is reported through the catch below.
-                If liner Like "*" & tbxChoixSujet.Text & "*" Then
+                ' Each [, ?, # and * of the typed text goes in brackets, so Like takes it as itself.
+                If liner Like "*" & System.Text.RegularExpressions.Regex.Replace(tbxChoixSujet.Text, "[\[?#*]", "[$0]") & "*" Then
 
                     If rtbxSujets.Text = "" Then
                         rtbxSujets.Text = liner

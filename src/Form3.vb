@@ -289,8 +289,9 @@ Public Class Form3
                 Dim arret_crypted As String = collSumFile(i + 3)
                 Dim ligneVide As String
                 ' Subjects sit between "@" signs in titre, as in "@X@Y@". Option Compare Text
-                ' makes Like ignore case. "[", "?", "*" and "#" in SujetAChercher act as patterns.
-                Dim SujetYouN As String = titre_line_FDR Like "*@" & SujetAChercher & "@*"
+                ' makes Like ignore case. "[", "?", "*" and "#" typed in SujetAChercher go in
+                ' brackets, so Like takes them as themselves.
+                Dim SujetYouN As String = titre_line_FDR Like "*@" & System.Text.RegularExpressions.Regex.Replace(SujetAChercher, "[\[?#*]", "[$0]") & "@*"
                 If SujetYouN = True Then
                     Articles = Articles + 1
                     lblMin.Text = "عدد الأحكام:"
@@ -1525,12 +1526,11 @@ Public Class Form3
     End Sub
 
     ''' <summary>
-    ''' Formats the first occurrence found from index 1. The two program announcement texts begin
-    ''' with a space, so their heading starts at index 1. If the text is absent, Find returns −1 and
-    ''' the format goes to whatever is already selected. The function always returns 0.
+    ''' Formats the first occurrence in the announcement text. If the text is absent, Find returns
+    ''' −1 and the format goes to whatever is already selected. The function always returns 0.
     ''' </summary>
     Function FormatStrInAnnonce(ByVal strAChercher As String, ByVal formatt As String) As Integer
-        rtbxAnnonce.Find(strAChercher, 1, RichTextBoxFinds.None)
+        rtbxAnnonce.Find(strAChercher, 0, RichTextBoxFinds.None)
         Select Case formatt
             Case "HighlightY"
                 rtbxAnnonce.SelectionBackColor = Color.Yellow
