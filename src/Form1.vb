@@ -666,8 +666,8 @@ Public Class Form1
             rtbxSujets.Clear()
 
             For Each liner In coll
-                ' Each [, ?, # and * of the typed text goes in brackets, so Like takes it as itself.
-                If liner Like "*" & System.Text.RegularExpressions.Regex.Replace(tbxChoixSujet.Text, "[\[?#*]", "[$0]") & "*" Then
+                ' LikeLiteral lets Like take the typed [, ?, # and * as themselves.
+                If liner Like "*" & LikeLiteral(tbxChoixSujet.Text) & "*" Then
 
                     If rtbxSujets.Text = "" Then
                         rtbxSujets.Text = liner

@@ -291,7 +291,7 @@ Public Class Form3
                 ' Subjects sit between "@" signs in titre, as in "@X@Y@". Option Compare Text
                 ' makes Like ignore case. "[", "?", "*" and "#" typed in SujetAChercher go in
                 ' brackets, so Like takes them as themselves.
-                Dim SujetYouN As String = titre_line_FDR Like "*@" & System.Text.RegularExpressions.Regex.Replace(SujetAChercher, "[\[?#*]", "[$0]") & "@*"
+                Dim SujetYouN As String = titre_line_FDR Like "*@" & LikeLiteral(SujetAChercher) & "@*"
                 If SujetYouN = True Then
                     Articles = Articles + 1
                     lblMin.Text = "عدد الأحكام:"

@@ -125,6 +125,13 @@ Module Module3
     End Sub
 
     ''' <summary>
+    ''' Typed text as a Like pattern that matches it as written: each [, ?, # and * goes in brackets.
+    ''' </summary>
+    Public Function LikeLiteral(ByVal typed As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(typed, "[\[?#*]", "[$0]")
+    End Function
+
+    ''' <summary>
     ''' Selects the first occurrence of str and scrolls to it.
     ''' </summary>
     Public Sub RechFirstStrInRtbx(ByVal str As String, ByVal rtbx As RichTextBox)
