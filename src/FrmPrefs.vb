@@ -68,7 +68,7 @@ Public Class FrmPrefs
     Private Sub grbxMiseAJour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grbxMiseAJour.Click
         un = True
         If un = True And deux = True And trois = True Then
-            Dim frm As New FrmStats
+            Dim frm As New frmStats
             frm.Show()
             un = False
             deux = False
