@@ -21,15 +21,15 @@ Partial Class Form1
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
-        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
-        Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.cbxAnnee = New System.Windows.Forms.ComboBox()
+        Me.cbxTribunal = New System.Windows.Forms.ComboBox()
         Me.cmdSearch = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.cmdExit = New System.Windows.Forms.Button()
         Me.cmdContents = New System.Windows.Forms.Button()
-        Me.cmdUpdate = New System.Windows.Forms.Button()
-        Me.cmdRechDet = New System.Windows.Forms.Button()
         Me.cmdPrefs = New System.Windows.Forms.Button()
+        Me.cmdRechDet = New System.Windows.Forms.Button()
+        Me.cmdBookmarks = New System.Windows.Forms.Button()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.btnManageAlerts = New System.Windows.Forms.Button()
         Me.lblVersion = New System.Windows.Forms.Label()
@@ -44,33 +44,33 @@ Partial Class Form1
         Me.tbxChoixSujet = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.lblCurrentAlerts = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnDemoFiles = New System.Windows.Forms.Button()
         Me.btnAbonnement = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.SuspendLayout()
         '
-        'ComboBox2
+        'cbxAnnee
         '
-        Me.ComboBox2.BackColor = System.Drawing.Color.White
-        Me.ComboBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ComboBox2.Location = New System.Drawing.Point(130, 80)
-        Me.ComboBox2.MaxDropDownItems = 7
-        Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(94, 28)
-        Me.ComboBox2.TabIndex = 2
-        Me.ComboBox2.Text = "إختيار السنة"
+        Me.cbxAnnee.BackColor = System.Drawing.Color.White
+        Me.cbxAnnee.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbxAnnee.Location = New System.Drawing.Point(130, 80)
+        Me.cbxAnnee.MaxDropDownItems = 7
+        Me.cbxAnnee.Name = "cbxAnnee"
+        Me.cbxAnnee.Size = New System.Drawing.Size(94, 28)
+        Me.cbxAnnee.TabIndex = 2
+        Me.cbxAnnee.Text = "إختيار السنة"
         '
-        'ComboBox3
+        'cbxTribunal
         '
-        Me.ComboBox3.BackColor = System.Drawing.Color.White
-        Me.ComboBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ComboBox3.Location = New System.Drawing.Point(239, 81)
-        Me.ComboBox3.MaxDropDownItems = 3
-        Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(134, 28)
-        Me.ComboBox3.TabIndex = 1
-        Me.ComboBox3.Text = "كل المحاكم"
+        Me.cbxTribunal.BackColor = System.Drawing.Color.White
+        Me.cbxTribunal.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbxTribunal.Location = New System.Drawing.Point(239, 81)
+        Me.cbxTribunal.MaxDropDownItems = 3
+        Me.cbxTribunal.Name = "cbxTribunal"
+        Me.cbxTribunal.Size = New System.Drawing.Size(134, 28)
+        Me.cbxTribunal.TabIndex = 1
+        Me.cbxTribunal.Text = "كل المحاكم"
         '
         'cmdSearch
         '
@@ -121,18 +121,18 @@ Partial Class Form1
         Me.ToolTip1.SetToolTip(Me.cmdContents, "Contents")
         Me.cmdContents.UseVisualStyleBackColor = False
         '
-        'cmdUpdate
+        'cmdPrefs
         '
-        Me.cmdUpdate.BackColor = System.Drawing.Color.LemonChiffon
-        Me.cmdUpdate.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
-        Me.cmdUpdate.ForeColor = System.Drawing.Color.MidnightBlue
-        Me.cmdUpdate.Location = New System.Drawing.Point(397, 456)
-        Me.cmdUpdate.Name = "cmdUpdate"
-        Me.cmdUpdate.Size = New System.Drawing.Size(103, 36)
-        Me.cmdUpdate.TabIndex = 7
-        Me.cmdUpdate.Text = "التفضيلات"
-        Me.ToolTip1.SetToolTip(Me.cmdUpdate, "Updating and search mode")
-        Me.cmdUpdate.UseVisualStyleBackColor = False
+        Me.cmdPrefs.BackColor = System.Drawing.Color.LemonChiffon
+        Me.cmdPrefs.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.cmdPrefs.ForeColor = System.Drawing.Color.MidnightBlue
+        Me.cmdPrefs.Location = New System.Drawing.Point(397, 456)
+        Me.cmdPrefs.Name = "cmdPrefs"
+        Me.cmdPrefs.Size = New System.Drawing.Size(103, 36)
+        Me.cmdPrefs.TabIndex = 7
+        Me.cmdPrefs.Text = "التفضيلات"
+        Me.ToolTip1.SetToolTip(Me.cmdPrefs, "Updating and search mode")
+        Me.cmdPrefs.UseVisualStyleBackColor = False
         '
         'cmdRechDet
         '
@@ -147,18 +147,18 @@ Partial Class Form1
         Me.ToolTip1.SetToolTip(Me.cmdRechDet, "Detailed Search")
         Me.cmdRechDet.UseVisualStyleBackColor = False
         '
-        'cmdPrefs
+        'cmdBookmarks
         '
-        Me.cmdPrefs.BackColor = System.Drawing.Color.LemonChiffon
-        Me.cmdPrefs.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
-        Me.cmdPrefs.ForeColor = System.Drawing.Color.MidnightBlue
-        Me.cmdPrefs.Location = New System.Drawing.Point(110, 456)
-        Me.cmdPrefs.Name = "cmdPrefs"
-        Me.cmdPrefs.Size = New System.Drawing.Size(287, 36)
-        Me.cmdPrefs.TabIndex = 11
-        Me.cmdPrefs.Text = "الأحكام المحفوظة والمبلَغة فور الصدور"
-        Me.ToolTip1.SetToolTip(Me.cmdPrefs, "Bookmarks and Alerts")
-        Me.cmdPrefs.UseVisualStyleBackColor = False
+        Me.cmdBookmarks.BackColor = System.Drawing.Color.LemonChiffon
+        Me.cmdBookmarks.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.cmdBookmarks.ForeColor = System.Drawing.Color.MidnightBlue
+        Me.cmdBookmarks.Location = New System.Drawing.Point(110, 456)
+        Me.cmdBookmarks.Name = "cmdBookmarks"
+        Me.cmdBookmarks.Size = New System.Drawing.Size(287, 36)
+        Me.cmdBookmarks.TabIndex = 11
+        Me.cmdBookmarks.Text = "الأحكام المحفوظة والمبلَغة فور الصدور"
+        Me.ToolTip1.SetToolTip(Me.cmdBookmarks, "Bookmarks and Alerts")
+        Me.cmdBookmarks.UseVisualStyleBackColor = False
         '
         'btnManageAlerts
         '
@@ -310,16 +310,16 @@ Partial Class Form1
         Me.lblCurrentAlerts.TabIndex = 72
         Me.lblCurrentAlerts.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
-        'Button1
+        'btnDemoFiles
         '
-        Me.Button1.BackColor = System.Drawing.Color.DarkGray
-        Me.Button1.Location = New System.Drawing.Point(10, 51)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(135, 29)
-        Me.Button1.TabIndex = 73
-        Me.Button1.Text = "Creation Demo files"
-        Me.Button1.UseVisualStyleBackColor = False
-        Me.Button1.Visible = False
+        Me.btnDemoFiles.BackColor = System.Drawing.Color.DarkGray
+        Me.btnDemoFiles.Location = New System.Drawing.Point(10, 51)
+        Me.btnDemoFiles.Name = "btnDemoFiles"
+        Me.btnDemoFiles.Size = New System.Drawing.Size(135, 29)
+        Me.btnDemoFiles.TabIndex = 73
+        Me.btnDemoFiles.Text = "Creation Demo files"
+        Me.btnDemoFiles.UseVisualStyleBackColor = False
+        Me.btnDemoFiles.Visible = False
         '
         'btnAbonnement
         '
@@ -339,7 +339,7 @@ Partial Class Form1
         Me.BackColor = System.Drawing.Color.Firebrick
         Me.ClientSize = New System.Drawing.Size(752, 509)
         Me.Controls.Add(Me.btnAbonnement)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnDemoFiles)
         Me.Controls.Add(Me.lblCurrentAlerts)
         Me.Controls.Add(Me.btnManageAlerts)
         Me.Controls.Add(Me.GroupBox1)
@@ -348,16 +348,16 @@ Partial Class Form1
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.rtbxSujets)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.cmdPrefs)
+        Me.Controls.Add(Me.cmdBookmarks)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.cmdRechDet)
         Me.Controls.Add(Me.cmdContents)
-        Me.Controls.Add(Me.cmdUpdate)
+        Me.Controls.Add(Me.cmdPrefs)
         Me.Controls.Add(Me.cmdExit)
-        Me.Controls.Add(Me.ComboBox3)
+        Me.Controls.Add(Me.cbxTribunal)
         Me.Controls.Add(Me.cmdSearch)
-        Me.Controls.Add(Me.ComboBox2)
+        Me.Controls.Add(Me.cbxAnnee)
         Me.Font = New System.Drawing.Font("Arial Narrow", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ForeColor = System.Drawing.Color.MidnightBlue
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -373,13 +373,13 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
-    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxAnnee As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxTribunal As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents cmdExit As System.Windows.Forms.Button
     Friend WithEvents cmdSearch As System.Windows.Forms.Button
     Friend WithEvents cmdContents As System.Windows.Forms.Button
-    Friend WithEvents cmdUpdate As System.Windows.Forms.Button
+    Friend WithEvents cmdPrefs As System.Windows.Forms.Button
     Friend WithEvents cmdRechDet As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents lblVersion As System.Windows.Forms.Label
@@ -395,8 +395,8 @@ Partial Class Form1
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents btnManageAlerts As System.Windows.Forms.Button
     Friend WithEvents lblCurrentAlerts As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnDemoFiles As System.Windows.Forms.Button
     Friend WithEvents btnAbonnement As System.Windows.Forms.Button
-    Friend WithEvents cmdPrefs As System.Windows.Forms.Button
+    Friend WithEvents cmdBookmarks As System.Windows.Forms.Button
 
 End Class

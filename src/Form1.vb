@@ -2,7 +2,7 @@
 ''' Main search window. Loading makes sure the data set under C:\Windows\xlldc is present, then
 ''' loads subjects, courts, years, bookmarks and announcements. The buttons open the detailed
 ''' search, help, preferences, bookmarks and alert forms. The routines from VerifDoubles on build
-''' demo data files, and ReduireTailleFichiers is run from Button1, which the designer hides.
+''' demo data files, and ReduireTailleFichiers is run from btnDemoFiles, which the designer hides.
 ''' </summary>
 Public Class Form1
     Dim lastDelOp As Boolean
@@ -351,8 +351,8 @@ Public Class Form1
 
 
         RemplissageCombosForm1etCollsPourL()
-        ComboBox2.Text = "اختيار السنة"
-        ComboBox3.Text = "كل المحاكم"
+        cbxAnnee.Text = "اختيار السنة"
+        cbxTribunal.Text = "كل المحاكم"
         ReadPrefs()
 
         fd.Hide()
@@ -456,12 +456,12 @@ Public Class Form1
 
         Try
             'fill in courts combobox
-            ComboBox3.Items.Clear()
+            cbxTribunal.Items.Clear()
             ' File number 1 is shared by several methods. If an exception leaves it open, the next
             ' FileOpen(1) raises until it is closed.
             FileOpen(1, "C:\Windows\xlldc\tri.txt", OpenMode.Input)
             Do While Not EOF(1)
-                ComboBox3.Items.Add(LineInput(1))
+                cbxTribunal.Items.Add(LineInput(1))
             Loop
             FileClose(1)
 
@@ -474,11 +474,11 @@ Public Class Form1
             Loop
             FileClose(1)
 
-            ComboBox2.Items.Clear()
+            cbxAnnee.Items.Clear()
             'fill in ann listing combobox
             FileOpen(1, "C:\Windows\xlldc\ann.txt", OpenMode.Input)
             Do While Not EOF(1)
-                ComboBox2.Items.Add(LineInput(1))
+                cbxAnnee.Items.Add(LineInput(1))
             Loop
             FileClose(1)
 
@@ -520,7 +520,7 @@ Public Class Form1
 
     End Function
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRechDet.Click
+    Private Sub cmdRechDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRechDet.Click
         On Error Resume Next
         Dim detFrm As New Form2
         Me.Hide()
@@ -528,7 +528,7 @@ Public Class Form1
         detFrm.ShowDialog()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
+    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
 
         Me.Cursor = Cursors.WaitCursor
         Form3AsBookmark = False
@@ -544,15 +544,15 @@ Public Class Form1
         If tbxChoixSujet.Text = "إدخال كلمة أو إختيار موضوع" Or tbxChoixSujet.Text = "" Then
             MsgBox("الرجاء إختيار موضوع على الأقل", MsgBoxStyle.MsgBoxRight, "المرجع كساندر")
             tbxChoixSujet.Text = "إدخال كلمة أو إختيار موضوع"
-            ComboBox2.Text = "إختيار السنة"
-            ComboBox3.Text = "كل المحاكم"
+            cbxAnnee.Text = "إختيار السنة"
+            cbxTribunal.Text = "كل المحاكم"
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
         SujetAChercher = tbxChoixSujet.Text
-        AnneeAChercher = ComboBox2.Text
-        TribunalAChercher = ComboBox3.Text
+        AnneeAChercher = cbxAnnee.Text
+        TribunalAChercher = cbxTribunal.Text
 
         OuSuisJe = "inForm1"
 
@@ -568,7 +568,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContents.Click
+    Private Sub cmdContents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContents.Click
         On Error Resume Next
         Dim FormHelp As New frmHelp
         OuSuisJe = "inForm1"
@@ -581,12 +581,12 @@ Public Class Form1
     ''' One handler serves all five bottom buttons. Their designer BackColor is LemonChiffon, which
     ''' MouseLeave restores.
     ''' </summary>
-    Private Sub cmdExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.MouseLeave, cmdPrefs.MouseLeave, cmdRechDet.MouseLeave, cmdUpdate.MouseLeave, cmdContents.MouseLeave
+    Private Sub cmdExit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.MouseLeave, cmdBookmarks.MouseLeave, cmdRechDet.MouseLeave, cmdPrefs.MouseLeave, cmdContents.MouseLeave
         On Error Resume Next
         sender.backcolor = Color.LemonChiffon
     End Sub
 
-    Private Sub cmdExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.MouseEnter, cmdPrefs.MouseEnter, cmdRechDet.MouseEnter, cmdUpdate.MouseEnter, cmdContents.MouseEnter
+    Private Sub cmdExit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.MouseEnter, cmdBookmarks.MouseEnter, cmdRechDet.MouseEnter, cmdPrefs.MouseEnter, cmdContents.MouseEnter
         On Error Resume Next
         sender.backcolor = Color.PaleGoldenrod
     End Sub
@@ -595,17 +595,17 @@ Public Class Form1
     ''' <summary>
     ''' The search button has its own colour pair; LightGray matches its designer BackColor.
     ''' </summary>
-    Private Sub Button1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSearch.MouseEnter
+    Private Sub cmdSearch_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSearch.MouseEnter
         On Error Resume Next
         sender.backcolor = Color.DarkGray
     End Sub
 
-    Private Sub Button1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSearch.MouseLeave
+    Private Sub cmdSearch_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSearch.MouseLeave
         On Error Resume Next
         sender.backcolor = Color.LightGray
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdate.Click
+    Private Sub cmdPrefs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrefs.Click
         Dim FormPrefere As New FrmPrefs
         OuSuisJe = "inForm1"
         FormPrefere.ShowDialog()
@@ -620,7 +620,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub btnPrefs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrefs.Click
+    Private Sub cmdBookmarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBookmarks.Click
         On Error Resume Next
 
         OuSuisJe = "inForm1"
@@ -908,7 +908,7 @@ Public Class Form1
             tbxChoixSujet.Text = rtbx.SelectedText
 
             If TypeRecherche = "OnTopic" Then
-                Button1_Click(sender, e)
+                cmdSearch_Click(sender, e)
             End If
 
         Catch ex As Exception
@@ -1440,9 +1440,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Button1 is hidden in the designer, so this runs only if the button is made visible.
+    ''' btnDemoFiles is hidden in the designer, so this runs only if the button is made visible.
     ''' </summary>
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnDemoFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDemoFiles.Click
         ReduireTailleFichiers()
     End Sub
 

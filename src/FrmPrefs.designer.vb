@@ -16,15 +16,15 @@ Partial Class FrmPrefs
     Private components As System.ComponentModel.IContainer
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnSavePrefs = New System.Windows.Forms.Button()
         Me.grbxMiseAJour = New System.Windows.Forms.GroupBox()
         Me.rbManualUpdate = New System.Windows.Forms.RadioButton()
         Me.rbAutoUpdate = New System.Windows.Forms.RadioButton()
         Me.tbxNumEnvoi = New System.Windows.Forms.TextBox()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
-        Me.Button4 = New System.Windows.Forms.Button()
-        Me.Button5 = New System.Windows.Forms.Button()
+        Me.btnMnlsum = New System.Windows.Forms.Button()
+        Me.btnCryptPass = New System.Windows.Forms.Button()
+        Me.btnUpdateMnlreg = New System.Windows.Forms.Button()
+        Me.btnFileList = New System.Windows.Forms.Button()
         Me.tbxAccessCode = New System.Windows.Forms.TextBox()
         Me.btnTahdithManu = New System.Windows.Forms.Button()
         Me.grbRecherche = New System.Windows.Forms.GroupBox()
@@ -34,18 +34,18 @@ Partial Class FrmPrefs
         Me.grbRecherche.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Button1
+        'btnSavePrefs
         '
-        Me.Button1.BackColor = System.Drawing.Color.LightGray
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.Black
-        Me.Button1.Location = New System.Drawing.Point(98, 160)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(178, 30)
-        Me.Button1.TabIndex = 6
-        Me.Button1.Text = "تسجيل التفضيلات"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.btnSavePrefs.BackColor = System.Drawing.Color.LightGray
+        Me.btnSavePrefs.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnSavePrefs.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.btnSavePrefs.ForeColor = System.Drawing.Color.Black
+        Me.btnSavePrefs.Location = New System.Drawing.Point(98, 160)
+        Me.btnSavePrefs.Name = "btnSavePrefs"
+        Me.btnSavePrefs.Size = New System.Drawing.Size(178, 30)
+        Me.btnSavePrefs.TabIndex = 6
+        Me.btnSavePrefs.Text = "تسجيل التفضيلات"
+        Me.btnSavePrefs.UseVisualStyleBackColor = False
         '
         'grbxMiseAJour
         '
@@ -88,49 +88,49 @@ Partial Class FrmPrefs
         Me.tbxNumEnvoi.TabIndex = 9
         Me.tbxNumEnvoi.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Button2
+        'btnMnlsum
         '
-        Me.Button2.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
-        Me.Button2.Location = New System.Drawing.Point(416, 32)
-        Me.Button2.Name = "Button2"
-        Me.Button2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Button2.Size = New System.Drawing.Size(126, 46)
-        Me.Button2.TabIndex = 10
-        Me.Button2.Text = "1. Transformation de lldcsumMOMcrypte en mnlsum ##.idr"
-        Me.Button2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnMnlsum.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.btnMnlsum.Location = New System.Drawing.Point(416, 32)
+        Me.btnMnlsum.Name = "btnMnlsum"
+        Me.btnMnlsum.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.btnMnlsum.Size = New System.Drawing.Size(126, 46)
+        Me.btnMnlsum.TabIndex = 10
+        Me.btnMnlsum.Text = "1. Transformation de lldcsumMOMcrypte en mnlsum ##.idr"
+        Me.btnMnlsum.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Button3
+        'btnCryptPass
         '
-        Me.Button3.ForeColor = System.Drawing.Color.White
-        Me.Button3.Location = New System.Drawing.Point(419, 80)
-        Me.Button3.Name = "Button3"
-        Me.Button3.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Button3.Size = New System.Drawing.Size(125, 46)
-        Me.Button3.TabIndex = 11
-        Me.Button3.Text = "2. Cryptage passE.txt en mnlpassC.idr"
-        Me.Button3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnCryptPass.ForeColor = System.Drawing.Color.White
+        Me.btnCryptPass.Location = New System.Drawing.Point(419, 80)
+        Me.btnCryptPass.Name = "btnCryptPass"
+        Me.btnCryptPass.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.btnCryptPass.Size = New System.Drawing.Size(125, 46)
+        Me.btnCryptPass.TabIndex = 11
+        Me.btnCryptPass.Text = "2. Cryptage passE.txt en mnlpassC.idr"
+        Me.btnCryptPass.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Button4
+        'btnUpdateMnlreg
         '
-        Me.Button4.ForeColor = System.Drawing.Color.White
-        Me.Button4.Location = New System.Drawing.Point(416, 128)
-        Me.Button4.Name = "Button4"
-        Me.Button4.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Button4.Size = New System.Drawing.Size(125, 46)
-        Me.Button4.TabIndex = 12
-        Me.Button4.Text = "3. Update manuel de mnlreg.idr, et ev. mnlhel.idr "
-        Me.Button4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnUpdateMnlreg.ForeColor = System.Drawing.Color.White
+        Me.btnUpdateMnlreg.Location = New System.Drawing.Point(416, 128)
+        Me.btnUpdateMnlreg.Name = "btnUpdateMnlreg"
+        Me.btnUpdateMnlreg.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.btnUpdateMnlreg.Size = New System.Drawing.Size(125, 46)
+        Me.btnUpdateMnlreg.TabIndex = 12
+        Me.btnUpdateMnlreg.Text = "3. Update manuel de mnlreg.idr, et ev. mnlhel.idr "
+        Me.btnUpdateMnlreg.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Button5
+        'btnFileList
         '
-        Me.Button5.ForeColor = System.Drawing.Color.White
-        Me.Button5.Location = New System.Drawing.Point(416, 176)
-        Me.Button5.Name = "Button5"
-        Me.Button5.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Button5.Size = New System.Drawing.Size(125, 46)
-        Me.Button5.TabIndex = 13
-        Me.Button5.Text = "4. Creation de mnlFileList ##.idr"
-        Me.Button5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnFileList.ForeColor = System.Drawing.Color.White
+        Me.btnFileList.Location = New System.Drawing.Point(416, 176)
+        Me.btnFileList.Name = "btnFileList"
+        Me.btnFileList.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.btnFileList.Size = New System.Drawing.Size(125, 46)
+        Me.btnFileList.TabIndex = 13
+        Me.btnFileList.Text = "4. Creation de mnlFileList ##.idr"
+        Me.btnFileList.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'tbxAccessCode
         '
@@ -186,20 +186,20 @@ Partial Class FrmPrefs
         '
         'FrmPrefs
         '
-        Me.AcceptButton = Me.Button1
+        Me.AcceptButton = Me.btnSavePrefs
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.Color.SandyBrown
         Me.ClientSize = New System.Drawing.Size(382, 214)
         Me.ControlBox = False
         Me.Controls.Add(Me.grbRecherche)
         Me.Controls.Add(Me.tbxAccessCode)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.btnFileList)
+        Me.Controls.Add(Me.btnUpdateMnlreg)
+        Me.Controls.Add(Me.btnCryptPass)
+        Me.Controls.Add(Me.btnMnlsum)
         Me.Controls.Add(Me.tbxNumEnvoi)
         Me.Controls.Add(Me.grbxMiseAJour)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnSavePrefs)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -215,15 +215,15 @@ Partial Class FrmPrefs
 
     End Sub
 
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnSavePrefs As System.Windows.Forms.Button
     Friend WithEvents grbxMiseAJour As System.Windows.Forms.GroupBox
     Friend WithEvents rbManualUpdate As System.Windows.Forms.RadioButton
     Friend WithEvents rbAutoUpdate As System.Windows.Forms.RadioButton
     Friend WithEvents tbxNumEnvoi As System.Windows.Forms.TextBox
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents btnMnlsum As System.Windows.Forms.Button
+    Friend WithEvents btnCryptPass As System.Windows.Forms.Button
+    Friend WithEvents btnUpdateMnlreg As System.Windows.Forms.Button
+    Friend WithEvents btnFileList As System.Windows.Forms.Button
     Friend WithEvents tbxAccessCode As System.Windows.Forms.TextBox
     Friend WithEvents btnTahdithManu As System.Windows.Forms.Button
 End Class

@@ -50,12 +50,12 @@ Public Class FrmPrefs
 
 
 #Region "Le bouton de validation"
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnSavePrefs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSavePrefs.Click
         Try
             'On ferme le formulaire et on retourne à lafficheur
             Me.Close()
         Catch ex As Exception
-            EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass FrmPrefs/Button1_Click", ex.ToString & vbCrLf & vbCrLf & WinVersion)
+            EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass FrmPrefs/btnSavePrefs_Click", ex.ToString & vbCrLf & vbCrLf & WinVersion)
         End Try
     End Sub
 #End Region
@@ -104,7 +104,7 @@ Public Class FrmPrefs
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnMnlsum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMnlsum.Click
         Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
         Dim motien As String, submotien As String
         Dim numEnvoi As String
@@ -150,7 +150,7 @@ Public Class FrmPrefs
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub btnCryptPass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCryptPass.Click
         Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
         Dim record As String
         Dim cptr As Integer
@@ -184,7 +184,7 @@ Public Class FrmPrefs
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub btnFileList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileList.Click
         Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
         Dim Cnt As Integer, filenpth As String(), filenm As String, ap As Integer
         Dim numEnvoi As String

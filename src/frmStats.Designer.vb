@@ -40,12 +40,12 @@
 		Me.btnVerifSUJetJUG = New System.Windows.Forms.Button()
 		Me.lblCounter = New System.Windows.Forms.Label()
 		Me.btnAppendNonCrypte = New System.Windows.Forms.Button()
-		Me.Button1 = New System.Windows.Forms.Button()
-		Me.Button3 = New System.Windows.Forms.Button()
+		Me.btnVerifSUJetJUGALL = New System.Windows.Forms.Button()
+		Me.btnFileList = New System.Windows.Forms.Button()
 		Me.tbxAccessCode = New System.Windows.Forms.TextBox()
 		Me.tbxNumEnvoi = New System.Windows.Forms.TextBox()
-		Me.Button2 = New System.Windows.Forms.Button()
-		Me.Button4 = New System.Windows.Forms.Button()
+		Me.btnCryptPass = New System.Windows.Forms.Button()
+		Me.btnUpdateFolders = New System.Windows.Forms.Button()
 		Me.SuspendLayout()
 		'
 		'lblAkherIrsal
@@ -175,27 +175,27 @@
 		Me.btnAppendNonCrypte.TabIndex = 12
 		Me.btnAppendNonCrypte.Text = "1bis/Append lldcsumMOM.idr - Desktop sur C:\lldc\lldcsumNONCRYPTE.idr"
 		'
-		'Button1
+		'btnVerifSUJetJUGALL
 		'
-		Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
-		Me.Button1.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
-		Me.Button1.Location = New System.Drawing.Point(0, 368)
-		Me.Button1.Name = "Button1"
-		Me.Button1.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Button1.Size = New System.Drawing.Size(216, 32)
-		Me.Button1.TabIndex = 13
-		Me.Button1.Text = "2bis/Verification des SUJ et JUG entre C:\ lldcsum.idr et C:\lldcsuj - C:\lldcjug"
+		Me.btnVerifSUJetJUGALL.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+		Me.btnVerifSUJetJUGALL.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+		Me.btnVerifSUJetJUGALL.Location = New System.Drawing.Point(0, 368)
+		Me.btnVerifSUJetJUGALL.Name = "btnVerifSUJetJUGALL"
+		Me.btnVerifSUJetJUGALL.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.btnVerifSUJetJUGALL.Size = New System.Drawing.Size(216, 32)
+		Me.btnVerifSUJetJUGALL.TabIndex = 13
+		Me.btnVerifSUJetJUGALL.Text = "2bis/Verification des SUJ et JUG entre C:\ lldcsum.idr et C:\lldcsuj - C:\lldcjug"
 		'
-		'Button3
+		'btnFileList
 		'
-		Me.Button3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
-		Me.Button3.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
-		Me.Button3.Location = New System.Drawing.Point(16, 432)
-		Me.Button3.Name = "Button3"
-		Me.Button3.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Button3.Size = New System.Drawing.Size(184, 32)
-		Me.Button3.TabIndex = 15
-		Me.Button3.Text = "4/Creation de lldcFileList ##.idr"
+		Me.btnFileList.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+		Me.btnFileList.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+		Me.btnFileList.Location = New System.Drawing.Point(16, 432)
+		Me.btnFileList.Name = "btnFileList"
+		Me.btnFileList.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.btnFileList.Size = New System.Drawing.Size(184, 32)
+		Me.btnFileList.TabIndex = 15
+		Me.btnFileList.Text = "4/Creation de lldcFileList ##.idr"
 		'
 		'tbxAccessCode
 		'
@@ -213,27 +213,27 @@
 		Me.tbxNumEnvoi.TabIndex = 17
 		Me.tbxNumEnvoi.Text = ""
 		'
-		'Button2
+		'btnCryptPass
 		'
-		Me.Button2.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
-		Me.Button2.Location = New System.Drawing.Point(16, 464)
-		Me.Button2.Name = "Button2"
-		Me.Button2.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Button2.Size = New System.Drawing.Size(184, 40)
-		Me.Button2.TabIndex = 18
-		Me.Button2.Text = "5/ Cryptage passCE.txt en lldcpassC.idr"
-		Me.Button2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+		Me.btnCryptPass.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+		Me.btnCryptPass.Location = New System.Drawing.Point(16, 464)
+		Me.btnCryptPass.Name = "btnCryptPass"
+		Me.btnCryptPass.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.btnCryptPass.Size = New System.Drawing.Size(184, 40)
+		Me.btnCryptPass.TabIndex = 18
+		Me.btnCryptPass.Text = "5/ Cryptage passCE.txt en lldcpassC.idr"
+		Me.btnCryptPass.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 		'
-		'Button4
+		'btnUpdateFolders
 		'
-		Me.Button4.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
-		Me.Button4.Location = New System.Drawing.Point(0, 504)
-		Me.Button4.Name = "Button4"
-		Me.Button4.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Button4.Size = New System.Drawing.Size(216, 32)
-		Me.Button4.TabIndex = 19
-		Me.Button4.Text = "6/ Creation  des 2 Update folders (Rentenor Update XX et lldc XX)"
-		Me.Button4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+		Me.btnUpdateFolders.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+		Me.btnUpdateFolders.Location = New System.Drawing.Point(0, 504)
+		Me.btnUpdateFolders.Name = "btnUpdateFolders"
+		Me.btnUpdateFolders.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.btnUpdateFolders.Size = New System.Drawing.Size(216, 32)
+		Me.btnUpdateFolders.TabIndex = 19
+		Me.btnUpdateFolders.Text = "6/ Creation  des 2 Update folders (Rentenor Update XX et lldc XX)"
+		Me.btnUpdateFolders.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 		'
 		'frmStats
 		'
@@ -241,12 +241,12 @@
 		Me.BackColor = System.Drawing.Color.Maroon
 		Me.ClientSize = New System.Drawing.Size(216, 541)
 		Me.ControlBox = False
-		Me.Controls.Add(Me.Button4)
-		Me.Controls.Add(Me.Button2)
+		Me.Controls.Add(Me.btnUpdateFolders)
+		Me.Controls.Add(Me.btnCryptPass)
 		Me.Controls.Add(Me.tbxNumEnvoi)
 		Me.Controls.Add(Me.tbxAccessCode)
-		Me.Controls.Add(Me.Button3)
-		Me.Controls.Add(Me.Button1)
+		Me.Controls.Add(Me.btnFileList)
+		Me.Controls.Add(Me.btnVerifSUJetJUGALL)
 		Me.Controls.Add(Me.btnAppendNonCrypte)
 		Me.Controls.Add(Me.lblCounter)
 		Me.Controls.Add(Me.btnVerifSUJetJUG)
@@ -275,10 +275,10 @@
 	Friend WithEvents btnVerifSUJetJUG As System.Windows.Forms.Button
 	Friend WithEvents lblCounter As System.Windows.Forms.Label
 	Friend WithEvents btnAppendNonCrypte As System.Windows.Forms.Button
-	Friend WithEvents Button1 As System.Windows.Forms.Button
-	Friend WithEvents Button3 As System.Windows.Forms.Button
+	Friend WithEvents btnVerifSUJetJUGALL As System.Windows.Forms.Button
+	Friend WithEvents btnFileList As System.Windows.Forms.Button
 	Friend WithEvents tbxAccessCode As System.Windows.Forms.TextBox
 	Friend WithEvents tbxNumEnvoi As System.Windows.Forms.TextBox
-	Friend WithEvents Button2 As System.Windows.Forms.Button
-	Friend WithEvents Button4 As System.Windows.Forms.Button
+	Friend WithEvents btnCryptPass As System.Windows.Forms.Button
+	Friend WithEvents btnUpdateFolders As System.Windows.Forms.Button
 End Class

@@ -282,10 +282,10 @@ Public Class frmStats
 	End Sub
 
 	''' <summary>
-	''' The reverse check of 2bis: every subject and judge in the list files must appear in at least
+	''' The reverse check of btnVerifSUJetJUG: every subject and judge in the list files must appear in at least
 	''' one record of lldcsum.idr.
 	''' </summary>
-	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+	Private Sub btnVerifSUJetJUGALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerifSUJetJUGALL.Click
 		Dim ligneSUJ, ligneFIXE, ligneTEL, ligneJUG, ligneJUG8, ligneSUJ8, ligneEXA1, ligneEXA2, ligneSUJET As String
 		Dim ResultFound As Boolean = False
 		Dim fso As Object = CreateObject("scripting.filesystemobject")
@@ -360,7 +360,7 @@ Public Class frmStats
 		MsgBox("Juges finis. Procedure terminee")
 	End Sub
 
-	Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnMnlsum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		Dim DeskTopFolderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
 		If tbxAccessCode.Text = "23694" Then
 			Dim numenvoi As String = tbxNumEnvoi.Text
@@ -387,7 +387,7 @@ Public Class frmStats
 	''' Writes the file list for this delivery number, followed by the 7 fixed data files. The list
 	''' file is opened in Append, so rerunning with the same number repeats every line.
 	''' </summary>
-	Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+	Private Sub btnFileList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileList.Click
 		Dim DeskTopFolderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
 		If tbxAccessCode.Text = "23694" Then
 			If tbxNumEnvoi.Text <> "" Then
@@ -431,7 +431,7 @@ Public Class frmStats
 	''' Every "C" and "E" anywhere in a line is removed before encryption, not just a prefix or
 	''' suffix. The output is appended, so each run adds the whole list again.
 	''' </summary>
-	Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+	Private Sub btnCryptPass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCryptPass.Click
 		'Crypte passCE.txt
 		Dim DeskTopFolderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
 		If tbxAccessCode.Text = "23694" Then
@@ -461,7 +461,7 @@ Public Class frmStats
 	''' All checks come before any change on disk. The rename below is the first thing that changes
 	''' anything, and after it a rerun stops at the ftidrMOM check.
 	''' </summary>
-	Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+	Private Sub btnUpdateFolders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateFolders.Click
 		Dim fso As Object = CreateObject("scripting.filesystemobject")
 		Dim DeskTopFolderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
 		If tbxAccessCode.Text <> "23694" Or tbxNumEnvoi.Text = "" Then

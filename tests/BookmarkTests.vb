@@ -28,7 +28,7 @@ Public Class BookmarkTests
         UI.Run(Sub()
                    Program.Enabled = True
                    Program.Show()
-                   Program.cmdPrefs.PerformClick()
+                   Program.cmdBookmarks.PerformClick()
                End Sub)
         Dim screen As Form3 = Newest(Of Form3)()
         UI.Run(Sub()

@@ -12,7 +12,7 @@ Module Child
         End If
         Dim f1 As Form1 = Start.Program
         Dim courts As Integer
-        UI.Run(Sub() courts = f1.ComboBox3.Items.Count)
+        UI.Run(Sub() courts = f1.cbxTribunal.Items.Count)
         Console.WriteLine("loaded, " & courts & " courts")
         If args(0) = "bookmarks" Then
             For Each bookmark As String In collBookmarks

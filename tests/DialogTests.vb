@@ -89,10 +89,10 @@ Public Class DialogTests
     <Fact>
     Sub PreferencesShowTheChoicesOfPrefsTxt()
         Dim shown As String = Nothing
-        InDialog(Program.cmdUpdate, Sub(f)
+        InDialog(Program.cmdPrefs, Sub(f)
                                         Dim p As FrmPrefs = f
                                         shown = p.rbOnChooseTopic.Checked & " " & p.rbAutoUpdate.Checked & " " & p.btnTahdithManu.Visible
-                                        p.Button1.PerformClick()
+                                        p.btnSavePrefs.PerformClick()
                                     End Sub)
         Assert.Equal("True True False", shown)
         UI.Run(Sub() Assert.True(Program.Enabled))
