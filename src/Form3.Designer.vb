@@ -45,8 +45,8 @@ Partial Class Form3
         Me.BtnRechInBookmarks = New System.Windows.Forms.Button
         Me.lbxBookmarks = New System.Windows.Forms.ListBox
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ChangeBookmarkToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteBookmarkToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.العودةالىاللائحةالكاملةToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.btnDelBookmark = New System.Windows.Forms.Button
         Me.btnChangeTitle = New System.Windows.Forms.Button
@@ -355,25 +355,25 @@ Partial Class Form3
         'ContextMenuStrip1
         '
         Me.ContextMenuStrip1.DropShadowEnabled = False
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.العودةالىاللائحةالكاملةToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ChangeBookmarkToolStripMenuItem, Me.DeleteBookmarkToolStripMenuItem, Me.العودةالىاللائحةالكاملةToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.ContextMenuStrip1.ShowImageMargin = False
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(224, 70)
         '
-        'ToolStripMenuItem1
+        'ChangeBookmarkToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(223, 22)
-        Me.ToolStripMenuItem1.Text = "تغيير الملاحظة أو العنوان"
+        Me.ChangeBookmarkToolStripMenuItem.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChangeBookmarkToolStripMenuItem.Name = "ChangeBookmarkToolStripMenuItem"
+        Me.ChangeBookmarkToolStripMenuItem.Size = New System.Drawing.Size(223, 22)
+        Me.ChangeBookmarkToolStripMenuItem.Text = "تغيير الملاحظة أو العنوان"
         '
-        'ToolStripMenuItem2
+        'DeleteBookmarkToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(223, 22)
-        Me.ToolStripMenuItem2.Text = "إزالة الملاحظة أو الحكم المحفوظ"
+        Me.DeleteBookmarkToolStripMenuItem.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DeleteBookmarkToolStripMenuItem.Name = "DeleteBookmarkToolStripMenuItem"
+        Me.DeleteBookmarkToolStripMenuItem.Size = New System.Drawing.Size(223, 22)
+        Me.DeleteBookmarkToolStripMenuItem.Text = "إزالة الملاحظة أو الحكم المحفوظ"
         '
         'العودةالىاللائحةالكاملةToolStripMenuItem
         '
@@ -710,8 +710,8 @@ Partial Class Form3
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents lblAnnonce As System.Windows.Forms.Label
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeBookmarkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteBookmarkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents DeleteStartingHereToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnChangeTitle As System.Windows.Forms.Button

@@ -77,7 +77,7 @@ Public Class Form3
                 ' The counter is updated before the file is read.
                 tbxCiffreArretDisplayed.Text = CptrResultats
                 Dim titre_line_FDR As String
-                Dim restre_line_FDR As String
+                Dim reste_line_FDR As String
                 Dim numero_line_FDR As String
                 Dim compteur As Int16
                 Dim TnR As String
@@ -87,7 +87,7 @@ Public Class Form3
                 FileOpen(1, FileDeResultats, OpenMode.Input)
                 Do Until EOF(1)
                     titre_line_FDR = LineInput(1)
-                    restre_line_FDR = LineInput(1)
+                    reste_line_FDR = LineInput(1)
                     numero_line_FDR = LineInput(1)
                     compteur = compteur + 1
                     If compteur = CptrResultats Then
@@ -101,7 +101,7 @@ Public Class Form3
                         If fso.fileexists("C:\Windows\xlldc\docs\" & jodecrypt(numero_line_FDR)) Then
                             rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & jodecrypt(numero_line_FDR), System.Text.Encoding.Default)
                             ' The second record field is appended after the document body.
-                            rtbxFullTextArret.Text &= vbCrLf & vbCrLf & restre_line_FDR
+                            rtbxFullTextArret.Text &= vbCrLf & vbCrLf & reste_line_FDR
                         End If
                         FileClose(1)
                         ' Latin commas become Arabic commas in both boxes. Highlighting runs after
@@ -142,14 +142,14 @@ Public Class Form3
                 Dim CptrResultats As Int16 = Val(tbxCiffreArretDisplayed.Text) - 1
                 tbxCiffreArretDisplayed.Text = CptrResultats.ToString
                 Dim titre_line_FDR As String
-                Dim restre_line_FDR As String
+                Dim reste_line_FDR As String
                 Dim numero_line_FDR As String
                 Dim compteur As Int16
                 Dim TnR As String
                 FileOpen(1, FileDeResultats, OpenMode.Input)
                 Do Until EOF(1)
                     titre_line_FDR = LineInput(1)
-                    restre_line_FDR = LineInput(1)
+                    reste_line_FDR = LineInput(1)
                     numero_line_FDR = LineInput(1)
                     compteur = compteur + 1
                     If compteur = CptrResultats Then
@@ -159,7 +159,7 @@ Public Class Form3
                         rtbxBoldArret.Text = TnR
                         If fso.fileexists("C:\Windows\xlldc\docs\" & jodecrypt(numero_line_FDR)) Then
                             rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & jodecrypt(numero_line_FDR), System.Text.Encoding.Default)
-                            rtbxFullTextArret.Text &= vbCrLf & vbCrLf & restre_line_FDR
+                            rtbxFullTextArret.Text &= vbCrLf & vbCrLf & reste_line_FDR
                         End If
                         FileClose(1)
                         rtbxFullTextArret.Text = Replace(rtbxFullTextArret.Text, ",", "،")
@@ -279,40 +279,39 @@ Public Class Form3
             ' The file is opened for Append, so records are added after anything already in it.
             FileDeResultats = "C:\Windows\Temp\mshmlktjwmm.txt"
             FileOpen(2, FileDeResultats, OpenMode.Append)
-            ' collSumFile holds four entries per decision: titre, restre, numero and encoded name.
+            ' collSumFile holds four entries per decision: subjects, judges, heading and encoded name.
             ' Its Count must be a multiple of 4; otherwise i+3 runs past the end and the Catch
             ' reports it.
             For i = 0 To collSumFile.Count - 1 Step 4
-                Dim titre_line_FDR As String = collSumFile(i)
-                Dim restre_line_FDR As String = collSumFile(i + 1)
-                Dim numero As String = collSumFile(i + 2)
+                Dim sujets_line As String = collSumFile(i)
+                Dim juges_line As String = collSumFile(i + 1)
+                Dim titre_line As String = collSumFile(i + 2)
                 Dim arret_crypted As String = collSumFile(i + 3)
                 Dim ligneVide As String
-                ' Subjects sit between "@" signs in titre, as in "@X@Y@". Option Compare Text
+                ' Subjects sit between "@" signs in sujets_line, as in "@X@Y@". Option Compare Text
                 ' makes Like ignore case. "[", "?", "*" and "#" typed in SujetAChercher go in
                 ' brackets, so Like takes them as themselves.
-                Dim SujetYouN As String = titre_line_FDR Like "*@" & LikeLiteral(SujetAChercher) & "@*"
+                Dim SujetYouN As String = sujets_line Like "*@" & LikeLiteral(SujetAChercher) & "@*"
                 If SujetYouN = True Then
                     Articles = Articles + 1
                     lblMin.Text = "عدد الأحكام:"
                     lblCiffreArretsTotaux.Text = Articles.ToString
                     ' Refresh redraws the running count, since the UI thread is busy in this loop.
                     lblCiffreArretsTotaux.Refresh()
-                    ' Writes numero, an empty field and the encoded name. The readers take these
-                    ' as heading, trailing text and document name, so the heading shown is numero
-                    ' and nothing is appended after the body.
-                    PrintLine(2, numero)
+                    ' Writes the heading, an empty trailing text and the encoded name, the three
+                    ' fields that the readers take, so nothing is appended after the body.
+                    PrintLine(2, titre_line)
                     PrintLine(2, ligneVide)
                     PrintLine(2, arret_crypted)
                     If Articles = 1 Then
-                        Dim tbxBoldArretText As String = Replace(numero, "---", vbNewLine)
+                        Dim tbxBoldArretText As String = Replace(titre_line, "---", vbNewLine)
                         tbxBoldArret.Text = tbxBoldArretText
                         rtbxBoldArret.Text = tbxBoldArretText
-                        Dim IdentifArretCrypt As String = jodecrypt(arret_crypted)
+                        Dim IdentifArret As String = jodecrypt(arret_crypted)
                         Dim numeroArret As String = ligneVide
-                        tbxNumArret.Text = IdentifArretCrypt
-                        If fso.fileexists("C:\Windows\xlldc\docs\" & IdentifArretCrypt) Then
-                            rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArretCrypt, System.Text.Encoding.Default)
+                        tbxNumArret.Text = IdentifArret
+                        If fso.fileexists("C:\Windows\xlldc\docs\" & IdentifArret) Then
+                            rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArret, System.Text.Encoding.Default)
                             rtbxFullTextArret.Text &= vbCrLf & vbCrLf & numeroArret
                         End If
                     End If
@@ -377,7 +376,7 @@ Public Class Form3
     Sub RechMulti()
         Try
             Dim Articles As Int16
-            Dim strJugesMultiAChercher() As String
+            Dim strSujetsMultiAChercher() As String
             lblElementsRecherche.Text = "...... Searching ......"
             btnPrint.Enabled = False
             btnSaveAsPdf.Enabled = False
@@ -389,38 +388,38 @@ Public Class Form3
             If fso.fileexists(tmpFile) Then
                 fso.deletefile(tmpFile)
             End If
-            strJugesMultiAChercher = Split(SujetMultiAChercher, "+")
+            strSujetsMultiAChercher = Split(SujetMultiAChercher, "+")
             Dim LISTE_Mono As String = ""
-            For nJuge As Int16 = 0 To UBound(strJugesMultiAChercher)
+            For nSujet As Int16 = 0 To UBound(strSujetsMultiAChercher)
                 FileDeResultats = "C:\Windows\Temp\mshmlktjwmm.txt"
                 FileOpen(2, FileDeResultats, OpenMode.Append)
                 For i = 0 To collSumFile.Count - 1 Step 4
-                    Dim titre_line_FDR As String = collSumFile(i)
-                    Dim restre_line_FDR As String = collSumFile(i + 1)
-                    Dim numero As String = collSumFile(i + 2)
+                    Dim sujets_line As String = collSumFile(i)
+                    Dim juges_line As String = collSumFile(i + 1)
+                    Dim titre_line As String = collSumFile(i + 2)
                     Dim arret_crypted As String = collSumFile(i + 3)
                     Dim ligneVide As String
                     ' Each pass keeps the judge's decisions on its subject (any subject when none was
                     ' chosen); LISTE_Mono keeps a decision on two chosen subjects from being
                     ' written twice.
-                    If (strJugesMultiAChercher(nJuge) = "" Or titre_line_FDR Like "*@" & strJugesMultiAChercher(nJuge) & "@*") And restre_line_FDR Like "*@" & JugeAChercher & "@*" And Not LISTE_Mono.Contains("@" & jodecrypt(arret_crypted)) Then
+                    If (strSujetsMultiAChercher(nSujet) = "" Or sujets_line Like "*@" & strSujetsMultiAChercher(nSujet) & "@*") And juges_line Like "*@" & JugeAChercher & "@*" And Not LISTE_Mono.Contains("@" & jodecrypt(arret_crypted)) Then
                         Articles = Articles + 1
                         lblMin.Text = "عدد الأحكام:"
                         lblCiffreArretsTotaux.Text = Articles.ToString
                         lblCiffreArretsTotaux.Refresh()
                         LISTE_Mono &= "@" & jodecrypt(arret_crypted)
-                        PrintLine(2, numero)
+                        PrintLine(2, titre_line)
                         PrintLine(2, ligneVide)
                         PrintLine(2, arret_crypted)
                         If Articles = 1 Then
-                            Dim tbxBoldArretText As String = Replace(numero, "---", vbNewLine)
+                            Dim tbxBoldArretText As String = Replace(titre_line, "---", vbNewLine)
                             tbxBoldArret.Text = tbxBoldArretText
                             rtbxBoldArret.Text = tbxBoldArretText
-                            Dim IdentifArretCrypt As String = jodecrypt(arret_crypted)
+                            Dim IdentifArret As String = jodecrypt(arret_crypted)
                             Dim numeroArret As String = ligneVide
-                            tbxNumArret.Text = IdentifArretCrypt
-                            If fso.fileexists("C:\Windows\xlldc\docs\" & IdentifArretCrypt) Then
-                                rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArretCrypt, System.Text.Encoding.Default)
+                            tbxNumArret.Text = IdentifArret
+                            If fso.fileexists("C:\Windows\xlldc\docs\" & IdentifArret) Then
+                                rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArret, System.Text.Encoding.Default)
                                 rtbxFullTextArret.Text &= vbCrLf & vbCrLf & numeroArret
                             End If
                             If ResumeContientAChercher <> "" Then
@@ -456,8 +455,8 @@ Public Class Form3
             Else
                 ' The first subject also drives the announcement lookup, which reads
                 ' SujetAChercher.
-                If Not strJugesMultiAChercher(0) = "" Then
-                    SujetAChercher = strJugesMultiAChercher(0)
+                If Not strSujetsMultiAChercher(0) = "" Then
+                    SujetAChercher = strSujetsMultiAChercher(0)
                     fichierAnnonce = "comptagesujetsDFT"
                     If Not BackgroundWorker2.IsBusy Then
                         BackgroundWorker2.RunWorkerAsync(fichierAnnonce)
@@ -563,13 +562,13 @@ Public Class Form3
                 ' there. Example: the number "12" at 400 in 1,000 characters starts the slice at
                 ' 402 and takes 70 characters.
                 Dim longtext As Integer = txtbox.Text.Length - (parag1 + AddedToArticle.ToString.Length)
-                Dim PasupPastextlength As Integer
+                Dim longueurParagraph2 As Integer
                 If longtext <= 70 Then
-                    PasupPastextlength = longtext - 1
+                    longueurParagraph2 = longtext - 1
                 Else
-                    PasupPastextlength = 70
+                    longueurParagraph2 = 70
                 End If
-                paragraph2 = txtbox.Text.Substring(parag1 + AddedToArticle.ToString.Length, PasupPastextlength)
+                paragraph2 = txtbox.Text.Substring(parag1 + AddedToArticle.ToString.Length, longueurParagraph2)
                 Dim LOI_LawArticle As String
                 Dim MY_LawArticle As String
                 Dim QUEL_NUM_Article As String
@@ -682,10 +681,10 @@ Public Class Form3
         Try
             Dim Articles As Int16
             Dim titre_line_ToSearch As String
-            Dim numero_line_ToSearch As String
+            Dim reste_line_ToSearch As String
             Dim arret_crypted_ToSearch As String
-            Dim IdentifArretCrypt As String
-            Dim numeroArret As String
+            Dim IdentifArret As String
+            Dim resteArret As String
             Cursor.Current = Cursors.WaitCursor
             tbxBahsDimn.Text = Trim(tbxBahsDimn.Text)
             If tbxBahsDimn.Text = "" Then
@@ -747,17 +746,17 @@ Public Class Form3
             FileOpen(2, FileDeResultats, OpenMode.Append)
             Do Until EOF(1)
                 titre_line_ToSearch = LineInput(1)
-                numero_line_ToSearch = LineInput(1)
+                reste_line_ToSearch = LineInput(1)
                 arret_crypted_ToSearch = LineInput(1)
                 ' The metadata is tested first, and the document file is read only when that test
                 ' fails. Like treats "*", "?", "#" and "[" in the term as patterns, and Option
                 ' Compare Text ignores case.
-                If titre_line_ToSearch Like "*" & tbxBahsDimn.Text & "*" Or numero_line_ToSearch Like "*" & tbxBahsDimn.Text & "*" Then
+                If titre_line_ToSearch Like "*" & tbxBahsDimn.Text & "*" Or reste_line_ToSearch Like "*" & tbxBahsDimn.Text & "*" Then
                     Articles = Articles + 1
                     gbxBahsDimn.Text = Articles.ToString
                     gbxBahsDimn.Refresh()
                     PrintLine(2, titre_line_ToSearch)
-                    PrintLine(2, numero_line_ToSearch)
+                    PrintLine(2, reste_line_ToSearch)
                     PrintLine(2, arret_crypted_ToSearch)
                     If Articles = 1 Then
                         Dim tbxBoldArretText As String = Replace(titre_line_ToSearch, "---", vbNewLine)
@@ -765,8 +764,8 @@ Public Class Form3
                         rtbxBoldArret.Text = tbxBoldArretText
                         tbxBoldArret.Refresh()
                         rtbxBoldArret.Refresh()
-                        IdentifArretCrypt = jodecrypt(arret_crypted_ToSearch)
-                        numeroArret = numero_line_ToSearch
+                        IdentifArret = jodecrypt(arret_crypted_ToSearch)
+                        resteArret = reste_line_ToSearch
                     End If
                 Else
                     Dim DocumentText As String
@@ -778,7 +777,7 @@ Public Class Form3
                         gbxBahsDimn.Text = Articles.ToString
                         gbxBahsDimn.Refresh()
                         PrintLine(2, titre_line_ToSearch)
-                        PrintLine(2, numero_line_ToSearch)
+                        PrintLine(2, reste_line_ToSearch)
                         PrintLine(2, arret_crypted_ToSearch)
                         If Articles = 1 Then
                             Dim tbxBoldArretText As String = Replace(titre_line_ToSearch, "---", vbNewLine)
@@ -786,8 +785,8 @@ Public Class Form3
                             rtbxBoldArret.Text = tbxBoldArretText
                             tbxBoldArret.Refresh()
                             rtbxBoldArret.Refresh()
-                            IdentifArretCrypt = jodecrypt(arret_crypted_ToSearch)
-                            numeroArret = numero_line_ToSearch
+                            IdentifArret = jodecrypt(arret_crypted_ToSearch)
+                            resteArret = reste_line_ToSearch
                         End If
                     End If
                 End If
@@ -820,11 +819,11 @@ Public Class Form3
                         lbxBahsDimn.Items.Add(tbxBahsDimn.Text)
                     End If
                 End If
-                If fso.fileexists("C:\Windows\xlldc\docs\" & IdentifArretCrypt) Then
-                    rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArretCrypt, System.Text.Encoding.Default)
-                    rtbxFullTextArret.Text &= vbCrLf & vbCrLf & numeroArret
+                If fso.fileexists("C:\Windows\xlldc\docs\" & IdentifArret) Then
+                    rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArret, System.Text.Encoding.Default)
+                    rtbxFullTextArret.Text &= vbCrLf & vbCrLf & resteArret
                 End If
-                tbxNumArret.Text = IdentifArretCrypt
+                tbxNumArret.Text = IdentifArret
                 lblElementsRecherche.Text = lblElementsRecherche.Text & " / " & tbxBahsDimn.Text
                 lblElementsRecherche.Refresh()
                 lblNbrArretsTrouves.Text = "عدد الأحكام لهذا البحث: " & CStr(Articles)
@@ -882,9 +881,9 @@ Public Class Form3
             Dim countLetterOrDigit As Int16
             Dim bookmark As String
             Dim identifArretCrypted As String = jocrypt(tbxNumArret.Text)
-            For Each juges As String In collBookmarks
-                If juges Like "*" & identifArretCrypted & "*" Then
-                    Dim strMSGtab() As String = Split(juges, separat)
+            For Each savedBookmark As String In collBookmarks
+                If savedBookmark Like "*" & identifArretCrypted & "*" Then
+                    Dim strMSGtab() As String = Split(savedBookmark, separat)
                     Dim notice As String = "هذا الحكم محفوظ سابقا تحت عنوان" & vbCrLf & vbCrLf & strMSGtab(0)
                     MsgBox(notice, MsgBoxStyle.MsgBoxRight, "المرجع كساندر")
                     Exit Sub
@@ -950,17 +949,17 @@ Public Class Form3
             If lbxBookmarks.SelectedIndex > -1 Then
                 Me.Cursor = Cursors.WaitCursor
                 Dim SelectedArretCrypted As String = lbxBookmarksH.Items(lbxBookmarks.SelectedIndex)
-                Dim fileNameCrypted As String
+                Dim fileName As String
                 Dim ResInRTBX As String
                 Dim DocumentText As String
                 ' The decision is found in collSumFile by comparing decoded names. A bookmark
                 ' whose decision is not in collSumFile leaves the boxes unchanged.
                 For i = 0 To collSumFile.Count - 1 Step 4
                     ResInRTBX = collSumFile(i + 2)
-                    fileNameCrypted = jodecrypt(collSumFile(i + 3))
-                    If fileNameCrypted = jodecrypt(SelectedArretCrypted) Then
+                    fileName = jodecrypt(collSumFile(i + 3))
+                    If fileName = jodecrypt(SelectedArretCrypted) Then
                         rtbxBoldArret.Text = ResInRTBX
-                        rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & fileNameCrypted, System.Text.Encoding.Default)
+                        rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & fileName, System.Text.Encoding.Default)
                         rtbxFullTextArret.Text &= vbCrLf & vbCrLf & DocumentText
                         Dim Bookmark As String = lbxBookmarks.SelectedItem.ToString
                         ' Notes containing "(Alert" carry words to paint blue after the first ":".
@@ -1129,8 +1128,8 @@ Public Class Form3
     Private Sub lbxBahsDimn_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbxBahsDimn.SelectedIndexChanged
         Try
             Dim cptrResEnC As Int16
-            Dim IdentifArretCrypt As String
-            Dim numeroArret As String
+            Dim IdentifArret As String
+            Dim resteArret As String
             Me.Cursor = Cursors.WaitCursor
             If lbxBahsDimn.SelectedIndex = -1 Then
                 Exit Sub
@@ -1150,12 +1149,12 @@ Public Class Form3
             derStrAChercherInBahsDimn = CStr(lbxBahsDimn.SelectedItem)
             derStrAChercherInMoulakhasYahtawi = Nothing
             Dim titre_line_ToSearch As String
-            Dim numero_line_ToSearch As String
+            Dim reste_line_ToSearch As String
             Dim arret_crypted_ToSearch As String
             FileOpen(1, FileDeResultats, OpenMode.Input)
             Do Until EOF(1)
                 titre_line_ToSearch = LineInput(1)
-                numero_line_ToSearch = LineInput(1)
+                reste_line_ToSearch = LineInput(1)
                 arret_crypted_ToSearch = LineInput(1)
                 cptrResEnC = cptrResEnC + 1
                 gbxBahsDimn.Text = cptrResEnC.ToString
@@ -1166,16 +1165,16 @@ Public Class Form3
                     rtbxBoldArret.Text = tbxBoldArretText
                     tbxBoldArret.Refresh()
                     rtbxBoldArret.Refresh()
-                    IdentifArretCrypt = jodecrypt(arret_crypted_ToSearch)
-                    numeroArret = numero_line_ToSearch
+                    IdentifArret = jodecrypt(arret_crypted_ToSearch)
+                    resteArret = reste_line_ToSearch
                 End If
             Loop
             FileClose(1)
-            If System.IO.File.Exists("C:\Windows\xlldc\docs\" & IdentifArretCrypt) Then
-                rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArretCrypt, System.Text.Encoding.Default)
-                rtbxFullTextArret.Text &= vbCrLf & vbCrLf & numeroArret
+            If System.IO.File.Exists("C:\Windows\xlldc\docs\" & IdentifArret) Then
+                rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArret, System.Text.Encoding.Default)
+                rtbxFullTextArret.Text &= vbCrLf & vbCrLf & resteArret
             End If
-            tbxNumArret.Text = IdentifArretCrypt
+            tbxNumArret.Text = IdentifArret
             lblElementsRecherche.Text = ""
             ' The header lists the levels up to the selected one, for example "  >>  base  >>
             ' term1".
@@ -1221,7 +1220,7 @@ Public Class Form3
         sender.backcolor = Color.LightGray
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ChangeBookmarkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeBookmarkToolStripMenuItem.Click
         ChangeBookmark()
     End Sub
     ''' <summary>
@@ -1249,17 +1248,17 @@ Public Class Form3
                             ' index, so the order is kept.
                             Dim coll As New Collection
                             Dim nLoop As Integer = -1
-                            For Each Bookmarkkz As String In collBookmarks
+                            For Each bookmarkEntry As String In collBookmarks
                                 nLoop = nLoop + 1
                                 If nLoop = selectedBookmarkIndex Then
                                     coll.Add(bookmark & separat & identifArretCrypted)
                                 Else
-                                    coll.Add(Bookmarkkz)
+                                    coll.Add(bookmarkEntry)
                                 End If
                             Next
                             collBookmarks.Clear()
-                            For Each Bookmarkkz As String In coll
-                                collBookmarks.Add(Bookmarkkz)
+                            For Each bookmarkEntry As String In coll
+                                collBookmarks.Add(bookmarkEntry)
                             Next
                         End If
                         Exit Sub
@@ -1278,7 +1277,7 @@ Public Class Form3
             EmailToMyGmail(CodeClient & "-" & RegisteredOwner & "-ERR Cass ChangeBookmark", ex.ToString & vbCrLf & vbCrLf & WinVersion)
         End Try
     End Sub
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub DeleteBookmarkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteBookmarkToolStripMenuItem.Click
         DeleteBookmark()
     End Sub
     ''' <summary>
@@ -1544,12 +1543,12 @@ Public Class Form3
     End Function
 
     Private Sub btnAnnouncement_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnnouncement.Click
-        Dim strWrittingToFile As String
+        Dim sujetMail As String
         Try
             ' Sends the request once: clearing the text makes later clicks do nothing until a new
             ' announcement sets it again.
             If btnAnnouncement.Text <> "" Then
-                strWrittingToFile = "URG (Cass) - " & Today.ToShortDateString & _
+                sujetMail = "URG (Cass) - " & Today.ToShortDateString & _
                 " - " & CodeClient & " " & btnAnnouncement.Text
                 Cursor.Current = Cursors.WaitCursor
                 btnAnnouncement.Text = ""
@@ -1557,7 +1556,7 @@ Public Class Form3
                         "sales@vendor.example" & vbCrLf & _
                         "01-123456", MsgBoxStyle.MsgBoxRight, "Fennotra sarl")
                 Cursor.Current = Cursors.Default
-                EmailToMyGmail(strWrittingToFile, "")
+                EmailToMyGmail(sujetMail, "")
             End If
         Catch ex As Exception
             EmailToMyGmail("ERR on Cass proc. btnAnnouncement_Click", ex.ToString & vbCrLf & vbCrLf & WinVersion)
