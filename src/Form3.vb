@@ -583,7 +583,7 @@ Public Class Form3
                         Dim CollLoisMarkaz As New ArrayList
                         Dim IsTELEcoLoi As Boolean
                         ' Each collDeclinaisons entry lists the names of one law separated by "@";
-                        ' the first name is the one matched against miam. A name at position 0 of
+                        ' the first name is the one matched against textesLois. A name at position 0 of
                         ' paragraph2 is not counted, because the test is Pos > 0.
                         For Each key As String In collDeclinaisons
                             Dim strTabCol() As String = key.Split(New Char() {"@"})
@@ -613,11 +613,11 @@ Public Class Form3
                             End If
                         End If
                         If LOI_LawArticle <> "" Then
-                            ' miam is read as one flat list. A line starting with "ووو" names the
+                            ' textesLois is read as one flat list. A line starting with "ووو" names the
                             ' law for the lines after it. "المادة N:" starts article N, and the
                             ' lines after it are appended until the next line starting with
                             ' "المادة ".
-                            For Each myLine As String In miam
+                            For Each myLine As String In textesLois
                                 If myLine.StartsWith("ووو") Then
                                     MY_LawArticle = myLine.Replace("ووو", "")
                                 Else

@@ -32,7 +32,7 @@ Module Module3
     Public isAboT As Boolean
     Public isAboT2 As Boolean
     Public HasNotRenewed As Boolean
-    Public miam As New ArrayList
+    Public textesLois As New ArrayList
     Public collDeclinaisons As New ArrayList
 
     ''' <summary>

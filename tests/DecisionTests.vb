@@ -78,22 +78,22 @@ Public Class DecisionTests
         isAboT = True
         isAboT2 = True
         collDeclinaisons.Add("الموجبات والعقود@قانون الموجبات")
-        miam.AddRange({"ووو" & "الموجبات والعقود", "المادة 12: العقد شريعة المتعاقدين.", "ولا يعدل إلا باتفاقهما.", "المادة 13: نص آخر."})
+        textesLois.AddRange({"ووو" & "الموجبات والعقود", "المادة 12: العقد شريعة المتعاقدين.", "ولا يعدل إلا باتفاقهما.", "المادة 13: نص آخر."})
         Try
             UI.Pending = showArticle
             doubleClick()
             ' The nearest law is taken, here one found 4 characters after the number before one 38 after.
             collDeclinaisons.Clear()
-            miam.Clear()
+            textesLois.Clear()
             collDeclinaisons.AddRange({"أصول المحاكمات المدنية@المحكمة", "الموجبات و العقود@قانون الموجبات"})
-            miam.AddRange({"ووو" & "أصول المحاكمات المدنية", "المادة 12: نص آخر.", "ووو" & "الموجبات و العقود", "المادة 12: العقد شريعة المتعاقدين."})
+            textesLois.AddRange({"ووو" & "أصول المحاكمات المدنية", "المادة 12: نص آخر.", "ووو" & "الموجبات و العقود", "المادة 12: العقد شريعة المتعاقدين."})
             UI.Pending = showArticle
             doubleClick()
         Finally
             isAboT = False
             isAboT2 = False
             collDeclinaisons.Clear()
-            miam.Clear()
+            textesLois.Clear()
         End Try
         Assert.Equal({"قانون الموجبات والعقود|المادة 12: العقد شريعة المتعاقدين." & vbCrLf & "ولا يعدل إلا باتفاقهما.",
                       "قانون الموجبات و العقود|المادة 12: العقد شريعة المتعاقدين."}, shown)
