@@ -9,7 +9,7 @@ Public Class Form1
     ''' <summary>
     ''' Subject lines from suj.txt, kept for the filter in WordSearchInSujets.
     ''' </summary>
-    Dim coll As New Collection
+    Dim collSujets As New Collection
 
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Cursor = Cursors.WaitCursor
@@ -93,7 +93,7 @@ Public Class Form1
             Dim icount As Integer
             Dim sline As String
             Dim shref As String
-            Dim sfoldeAndFile As String
+            Dim sfolderAndFile As String
 
             ' Each list line names one file. A numeric name is fetched as an .idr into docs;
             ' anything else is fetched as a .txt into xlldc. icount also counts lines that are
@@ -104,22 +104,22 @@ Public Class Form1
 
                 If IsNumeric(sline) Then
                     shref = ActiveSite & "/DocsDemoC/xlldc/ftidr/" & sline & ".idr"
-                    sfoldeAndFile = "C:\Windows\xlldc\docs\" & sline & ".idr"
+                    sfolderAndFile = "C:\Windows\xlldc\docs\" & sline & ".idr"
                 Else
                     shref = ActiveSite & "/DocsDemoC/xlldc/" & sline & ".txt"
-                    sfoldeAndFile = "C:\Windows\xlldc\" & sline & ".txt"
+                    sfolderAndFile = "C:\Windows\xlldc\" & sline & ".txt"
                 End If
 
                 ' Lines whose resolved path leaves C:\Windows\xlldc, such as ones containing
                 ' "..\", are skipped rather than downloaded.
-                If Not IsPathInsideFolder("C:\Windows\xlldc", sfoldeAndFile) Then
+                If Not IsPathInsideFolder("C:\Windows\xlldc", sfolderAndFile) Then
                     Continue Do
                 End If
 
                 Try
                     My.Computer.Network.DownloadFile(
                        shref,
-                       sfoldeAndFile)
+                       sfolderAndFile)
                 Catch ex As Exception
                     ' A failed file ends the program with the folder incomplete. The count check
                     ' above then forces a fresh full download at the next start.
@@ -169,7 +169,7 @@ Public Class Form1
             fd.Label1.Text = "...Loading Rentenor - DEMO VERSION..."
             fd.Refresh()
 
-            RemplAnnonceInSplahScreen("/rentenor/CurrentAnnonce.txt")
+            RemplAnnonceInSplashScreen("/rentenor/CurrentAnnonce.txt")
 
             Dim fso = CreateObject("Scripting.FileSystemObject")
 
@@ -466,11 +466,11 @@ Public Class Form1
             FileClose(1)
 
             rtbxSujets.LoadFile("C:\Windows\xlldc\suj.txt", RichTextBoxStreamType.PlainText)
-            'subjects added to coll
+            'subjects added to collSujets
             FileOpen(1, "C:\Windows\xlldc\suj.txt", OpenMode.Input)
             Do While Not EOF(1)
                 linePourColl = LineInput(1)
-                coll.Add(linePourColl)
+                collSujets.Add(linePourColl)
             Loop
             FileClose(1)
 
@@ -657,7 +657,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the visible subject list from coll, keeping only lines that contain the typed text.
+    ''' Rebuilds the visible subject list from collSujets, keeping only lines that contain the typed text.
     ''' </summary>
     Sub WordSearchInSujets()
         Try
@@ -665,7 +665,7 @@ Public Class Form1
 
             rtbxSujets.Clear()
 
-            For Each liner In coll
+            For Each liner In collSujets
                 ' LikeLiteral lets Like take the typed [, ?, # and * as themselves.
                 If liner Like "*" & LikeLiteral(tbxChoixSujet.Text) & "*" Then
 
@@ -684,7 +684,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Public Sub RemplAnnonceInSplahScreen(ByVal annonce As String)
+    Public Sub RemplAnnonceInSplashScreen(ByVal annonce As String)
         Dim tmpDirLoc As String = My.Computer.FileSystem.SpecialDirectories.Temp
 
         Try
@@ -694,15 +694,15 @@ Public Class Form1
             "http://www.primary-server.example" & annonce,
              tmpDirLoc & "/CurrentAnnoncePourSplash.txt", "", "", False, 10000, True)
 
-            Dim annonceCurrentPahtFile As String = tmpDirLoc & "/CurrentAnnoncePourSplash.txt"
+            Dim annonceCurrentPathFile As String = tmpDirLoc & "/CurrentAnnoncePourSplash.txt"
 
-            If IO.File.Exists(annonceCurrentPahtFile) Then
-                FileOpen(1, annonceCurrentPahtFile, OpenMode.Input)
+            If IO.File.Exists(annonceCurrentPathFile) Then
+                FileOpen(1, annonceCurrentPathFile, OpenMode.Input)
 
                 ' Same layout as CurrentAnnonce.txt, with the body from the seventh line on. Fewer
                 ' than six lines makes LineInput raise; the file is closed and the error swallowed
                 ' below.
-                Dim allignemntOp As String = LineInput(1)
+                Dim alignementOp As String = LineInput(1)
 
                 Dim textAOmettre As String = LineInput(1)
                 Dim textAMarquer As String = LineInput(1)
@@ -719,7 +719,7 @@ Public Class Form1
 
                 fd.Refresh()
 
-                If allignemntOp = "L" Then
+                If alignementOp = "L" Then
                     fd.rtbxAnnonceCurrent.RightToLeft = RightToLeft.No
                 Else
                     fd.rtbxAnnonceCurrent.RightToLeft = RightToLeft.Yes
@@ -781,12 +781,12 @@ Public Class Form1
     Public Sub LoadAndFormatCurrentAnnonce()
         Try
             Dim tmpDirLoc As String = My.Computer.FileSystem.SpecialDirectories.Temp
-            Dim annonceCurrentPahtFile As String = tmpDirLoc & "/CurrentAnnonce.txt"
+            Dim annonceCurrentPathFile As String = tmpDirLoc & "/CurrentAnnonce.txt"
 
-            If IO.File.Exists(annonceCurrentPahtFile) Then
-                FileOpen(1, annonceCurrentPahtFile, OpenMode.Input)
+            If IO.File.Exists(annonceCurrentPathFile) Then
+                FileOpen(1, annonceCurrentPathFile, OpenMode.Input)
 
-                Dim allignemntOp As String = LineInput(1)
+                Dim alignementOp As String = LineInput(1)
 
                 Dim textAOmettre As String = LineInput(1)
                 Dim textAMarquer As String = LineInput(1)
@@ -804,7 +804,7 @@ Public Class Form1
 
                 rtbxAnnonceCurrent.Show()
 
-                If allignemntOp = "L" Then
+                If alignementOp = "L" Then
                     rtbxAnnonceCurrent.RightToLeft = RightToLeft.No
                 Else
                     rtbxAnnonceCurrent.RightToLeft = RightToLeft.Yes
@@ -1348,7 +1348,7 @@ Public Class Form1
         Dim ie As Integer
         Dim i As Integer
         Dim oneline3 As String
-        Dim tabliigne() As String
+        Dim tabLigne() As String
         Dim oneline31 As String
 
         FileOpen(1, "C:\lldcDemo\reg.txt", OpenMode.Input)
@@ -1362,9 +1362,9 @@ Public Class Form1
 
             ' The second line of each 4-line record lists names separated by "@". Empty pieces are
             ' skipped, and names keep their first-seen order without duplicates.
-            tabliigne = Split(oneline3, "@")
+            tabLigne = Split(oneline3, "@")
 
-            For Each oneline31 In tabliigne
+            For Each oneline31 In tabLigne
 
                 oneline31 = oneline31.Replace("@", "")
 
@@ -1491,13 +1491,13 @@ Public Class Form1
 
     Private Sub btnAbonnement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbonnement.Click
 
-        Dim neVoulezVous As Object = InputBox("الرجاء تسجيل الأسم ورقم الهاتف", "الإشتراك")
+        Dim demandeAbo As Object = InputBox("الرجاء تسجيل الأسم ورقم الهاتف", "الإشتراك")
 
         ' Cancel returns "". Requests under 5 characters are dropped without a message.
-        If Not neVoulezVous = "" And neVoulezVous.ToString.Length >= 5 Then
+        If Not demandeAbo = "" And demandeAbo.ToString.Length >= 5 Then
             Me.Cursor = Cursors.WaitCursor
 
-            EmailToMyGmail("DEMANDE ABO de " & CodeClient, neVoulezVous.ToString)
+            EmailToMyGmail("DEMANDE ABO de " & CodeClient, demandeAbo.ToString)
 
             Me.Cursor = Cursors.Default
 
