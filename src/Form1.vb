@@ -148,9 +148,9 @@ Public Class Form1
             If My.Settings.NomUser = "" Then
                 ' Cancel returns an empty string. Any name under 5 characters ends the program, so
                 ' the prompt returns at every start until a valid name is saved.
-                Dim userName As Object = InputBox("Please enter your name:")
+                Dim userName As String = InputBox("Please enter your name:")
 
-                If Not userName.ToString = "" And userName.ToString.Length >= 5 Then
+                If Not userName = "" And userName.Length >= 5 Then
                     My.Settings.NomUser = userName
                     My.Settings.Save()
                     CodeClient = My.Settings.NomUser
@@ -185,44 +185,44 @@ Public Class Form1
             ' Startup stops with a message if the docs folder or any of the listed data files is
             ' missing.
             If Not fso.folderexists("C:\Windows\xlldc\docs") Then
-                MsgBox("Some folders are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some folders are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
             If Not fso.fileexists("C:\Windows\xlldc\suj.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
             If Not fso.fileexists("C:\Windows\xlldc\totsuj.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
             If Not fso.fileexists("C:\Windows\xlldc\sum.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
             If Not fso.fileexists("C:\Windows\xlldc\ann.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
             If Not fso.fileexists("C:\Windows\xlldc\hel.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
             If Not fso.fileexists("C:\Windows\xlldc\jug.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
             If Not fso.fileexists("C:\Windows\xlldc\reg.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
             If Not fso.fileexists("C:\Windows\xlldc\prefs.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
 
             If Not fso.fileexists("C:\Windows\xlldc\tri.txt") Then
-                MsgBox("Some files are missing. Please contact Fennotra" & Chr(13) & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
+                MsgBox("Some files are missing. Please contact Fennotra" & vbCr & "(01/000000-1)", MsgBoxStyle.Critical, "Fennotra: Warning message")
                 End
             End If
 
@@ -331,11 +331,9 @@ Public Class Form1
             DecryptFile(HibasNum, "C:\Windows\xlldc\sum.txt", "C:\WINDOWS\Temp\dtsnq543D.txt")
 
             FileOpen(1, "C:\WINDOWS\Temp\dtsnq543D.txt", OpenMode.Input)
-            Dim sSumLine As String = String.Empty
             While Not EOF(1)
                 ' One entry a line, read whole, so a comma inside a heading stays in its entry.
-                sSumLine = LineInput(1)
-                collSumFile.Add(sSumLine)
+                collSumFile.Add(LineInput(1))
             End While
             FileClose(1)
 
@@ -452,8 +450,6 @@ Public Class Form1
     End Sub
     Sub RemplissageCombosForm1etCollsPourL()
 
-        Dim linePourColl As String
-
         Try
             'fill in courts combobox
             cbxTribunal.Items.Clear()
@@ -469,8 +465,7 @@ Public Class Form1
             'subjects added to collSujets
             FileOpen(1, "C:\Windows\xlldc\suj.txt", OpenMode.Input)
             Do While Not EOF(1)
-                linePourColl = LineInput(1)
-                collSujets.Add(linePourColl)
+                collSujets.Add(LineInput(1))
             Loop
             FileClose(1)
 
@@ -1491,13 +1486,13 @@ Public Class Form1
 
     Private Sub btnAbonnement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbonnement.Click
 
-        Dim demandeAbo As Object = InputBox("الرجاء تسجيل الأسم ورقم الهاتف", "الإشتراك")
+        Dim demandeAbo As String = InputBox("الرجاء تسجيل الأسم ورقم الهاتف", "الإشتراك")
 
         ' Cancel returns "". Requests under 5 characters are dropped without a message.
-        If Not demandeAbo = "" And demandeAbo.ToString.Length >= 5 Then
+        If Not demandeAbo = "" And demandeAbo.Length >= 5 Then
             Me.Cursor = Cursors.WaitCursor
 
-            EmailToMyGmail("DEMANDE ABO de " & CodeClient, demandeAbo.ToString)
+            EmailToMyGmail("DEMANDE ABO de " & CodeClient, demandeAbo)
 
             Me.Cursor = Cursors.Default
 

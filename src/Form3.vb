@@ -291,8 +291,7 @@ Public Class Form3
                 ' Subjects sit between "@" signs in sujets_line, as in "@X@Y@". Option Compare Text
                 ' makes Like ignore case. "[", "?", "*" and "#" typed in SujetAChercher go in
                 ' brackets, so Like takes them as themselves.
-                Dim SujetYouN As String = sujets_line Like "*@" & LikeLiteral(SujetAChercher) & "@*"
-                If SujetYouN = True Then
+                If sujets_line Like "*@" & LikeLiteral(SujetAChercher) & "@*" Then
                     Articles = Articles + 1
                     lblMin.Text = "عدد الأحكام:"
                     lblCiffreArretsTotaux.Text = Articles.ToString
@@ -308,11 +307,10 @@ Public Class Form3
                         tbxBoldArret.Text = tbxBoldArretText
                         rtbxBoldArret.Text = tbxBoldArretText
                         Dim IdentifArret As String = jodecrypt(arret_crypted)
-                        Dim numeroArret As String = ligneVide
                         tbxNumArret.Text = IdentifArret
                         If fso.fileexists("C:\Windows\xlldc\docs\" & IdentifArret) Then
                             rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArret, System.Text.Encoding.Default)
-                            rtbxFullTextArret.Text &= vbCrLf & vbCrLf & numeroArret
+                            rtbxFullTextArret.Text &= vbCrLf & vbCrLf & ligneVide
                         End If
                     End If
                 End If
@@ -416,14 +414,13 @@ Public Class Form3
                             tbxBoldArret.Text = tbxBoldArretText
                             rtbxBoldArret.Text = tbxBoldArretText
                             Dim IdentifArret As String = jodecrypt(arret_crypted)
-                            Dim numeroArret As String = ligneVide
                             tbxNumArret.Text = IdentifArret
                             If fso.fileexists("C:\Windows\xlldc\docs\" & IdentifArret) Then
                                 rtbxFullTextArret.Text = IO.File.ReadAllText("C:\Windows\xlldc\docs\" & IdentifArret, System.Text.Encoding.Default)
-                                rtbxFullTextArret.Text &= vbCrLf & vbCrLf & numeroArret
+                                rtbxFullTextArret.Text &= vbCrLf & vbCrLf & ligneVide
                             End If
                             If ResumeContientAChercher <> "" Then
-                                RechStrInRtbx(ResumeContientAChercher.ToString, rtbxBoldArret)
+                                RechStrInRtbx(ResumeContientAChercher, rtbxBoldArret)
                                 ' The summary term is kept so that paging highlights it in the
                                 ' bold box.
                                 derStrAChercherInMoulakhasYahtawi = ResumeContientAChercher
@@ -835,10 +832,10 @@ Public Class Form3
                 gbxBahsDimn.Text = "البحث ضمن هذا البحث عن:"
                 gbxBahsDimn.Refresh()
                 If sender Is btnBahsDimn Then
-                    RechStrInRtbx(tbxBahsDimn.Text.ToString, rtbxBoldArret)
-                    RechStrInRtbx(tbxBahsDimn.Text.ToString, rtbxFullTextArret)
-                    RechFirstStrInRtbx(tbxBahsDimn.Text.ToString, rtbxBoldArret)
-                    RechFirstStrInRtbx(tbxBahsDimn.Text.ToString, rtbxFullTextArret)
+                    RechStrInRtbx(tbxBahsDimn.Text, rtbxBoldArret)
+                    RechStrInRtbx(tbxBahsDimn.Text, rtbxFullTextArret)
+                    RechFirstStrInRtbx(tbxBahsDimn.Text, rtbxBoldArret)
+                    RechFirstStrInRtbx(tbxBahsDimn.Text, rtbxFullTextArret)
                 End If
                 ' Article terms (containing "مادة" or purely numeric) promote Mawadi, and other
                 ' terms promote Harfi. Each is skipped when its subscription flag is set.

@@ -199,7 +199,7 @@ Module Module1
                 Dim idx As Integer = tmp.IndexOf(vbCrLf)
 
 
-                If idx > False Then
+                If idx > 0 Then
                     Clipboard.SetText(Left(tmp, idx))
                 End If
 

@@ -86,7 +86,7 @@ Module Module3
     ''' </summary>
     Public Function CheckConnection(ByVal url As String) As Boolean
         Try
-            Dim httpReq As Net.HttpWebRequest = CType(Net.WebRequest.Create(url), Net.HttpWebRequest)
+            Dim httpReq As Net.WebRequest = Net.WebRequest.Create(url)
             httpReq.Timeout = 10000
             httpReq.GetResponse().Close()
             Return True

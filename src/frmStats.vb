@@ -116,12 +116,12 @@ Public Class frmStats
 				CountfileExistsOK += 1
 			Else
 				FileOpen(5, "C:\lldc\manquants.idr", OpenMode.Append)
-				PrintLine(5, ligne5.ToString)
+				PrintLine(5, ligne5)
 				FileClose(5)
 			End If
 		Loop
 		FileClose(1)
-		MsgBox("Number of 'added' files: " & CountRecordDocs - CountfileExistsOK & Chr(13) & CountRecordDocs & " files in lldcsum.idr" & Chr(13) & CountfileExistsOK & " files in 'C:\lldc\ftidr'")
+		MsgBox("Number of 'added' files: " & CountRecordDocs - CountfileExistsOK & vbCr & CountRecordDocs & " files in lldcsum.idr" & vbCr & CountfileExistsOK & " files in 'C:\lldc\ftidr'")
 	End Sub
 
 	''' <summary>
@@ -154,7 +154,7 @@ Public Class frmStats
 			End If
 		Loop
 		FileClose(1)
-		MsgBox("Number of missing files: " & CountRecordDocs - CountfileExistsOK & Chr(13) & CountRecordDocs & " files in lldcsumMOM.idr" & Chr(13) & CountfileExistsOK & " files in 'ftidrMOM'")
+		MsgBox("Number of missing files: " & CountRecordDocs - CountfileExistsOK & vbCr & CountRecordDocs & " files in lldcsumMOM.idr" & vbCr & CountfileExistsOK & " files in 'ftidrMOM'")
 	End Sub
 
 	''' <summary>
@@ -236,7 +236,7 @@ Public Class frmStats
 		FileClose(1)
 		lblCounter.Visible = False
 
-		MsgBox(Counter.ToString & " records de lldcsumMOM verifies" & Chr(13))
+		MsgBox(Counter.ToString & " records de lldcsumMOM verifies" & vbCr)
 
 	End Sub
 
