@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Detailed search: subjects, judge, years, decision number and words of the summary. The
-''' criteria go through Module1 to Form3.RechMulti, which runs on a background thread.
+''' criteria go through Module1 to Form3.RechMulti, which runs on Form3's own thread.
 ''' </summary>
 Public Class Form2
 

@@ -1460,7 +1460,7 @@ Public Class Form3
                     Dim NombreDF As String
                     Dim NombreComp As String
                     Dim SujetFinal As Boolean
-                    ' File number 1 is also used by the UI-thread readers on this form, and
+                    ' File number 1 is also used by the other readers on this form, and
                     ' FileOpen raises an exception if that number is already open.
                     FileOpen(1, FichierComptage, OpenMode.Input)
                     While Not EOF(1)
