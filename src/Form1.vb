@@ -282,11 +282,11 @@ Public Class Form1
 
             End If
 
-            ' Any failure while reading the Word version is ignored and leaves WordAkbarMin12 as
+            ' Any failure while reading the Word version is ignored and leaves WordOlderThan12 as
             ' it was.
             Try
                 If Form3.GetWordVersion < 12 Then
-                    WordAkbarMin12 = True
+                    WordOlderThan12 = True
                 End If
             Catch ex As Exception
 

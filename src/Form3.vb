@@ -353,7 +353,7 @@ Public Class Form3
             ElemRechPourBahsDimn = SujetAChercher & " - " & TribunalAChercher & ElemRech
             lblNbrArretsTrouves.Text = "عدد الأحكام لهذا البحث: " & CStr(Articles)
             btnPrint.Enabled = True
-            If WordAkbarMin12 = True Then
+            If WordOlderThan12 = True Then
                 btnSaveAsPdf.Enabled = False
             Else
                 btnSaveAsPdf.Enabled = True
@@ -485,7 +485,7 @@ Public Class Form3
             tbxCiffreArretDisplayed.Text = "1"
             lblCiffreArretsTotaux.Text = Articles.ToString
             btnPrint.Enabled = True
-            If WordAkbarMin12 = True Then
+            If WordOlderThan12 = True Then
                 btnSaveAsPdf.Enabled = False
             Else
                 btnSaveAsPdf.Enabled = True
@@ -982,7 +982,7 @@ Public Class Form3
             btnDelBookmark.Enabled = True
             btnChangeTitle.Enabled = True
             btnPrint.Enabled = True
-            If WordAkbarMin12 = True Then
+            If WordOlderThan12 = True Then
                 btnSaveAsPdf.Enabled = False
             Else
                 btnSaveAsPdf.Enabled = True

@@ -24,7 +24,7 @@ Module Module3
     Public HibasNum As String = "Hb7391"
     Public firstStart As Boolean = True
     Public heureOuverture As Date
-    Public WordAkbarMin12 As Boolean
+    Public WordOlderThan12 As Boolean
     Public Form3AsBookmark As Boolean
     ''' <summary>
     ''' Subscription flags checked before a law article is shown.
