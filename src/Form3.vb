@@ -578,7 +578,7 @@ Public Class Form3
                     ' isAboT2 True shows nothing.
                     If isAboT = True And isAboT2 = True Then
                         Dim CollLoisMarkaz As New ArrayList
-                        Dim IsTELEcoLoi As Boolean
+                        Dim IsLoiCommerceMaritime As Boolean
                         ' Each collDeclinaisons entry lists the names of one law separated by "@";
                         ' the first name is the one matched against textesLois. A name at position 0 of
                         ' paragraph2 is not counted, because the test is Pos > 0.
@@ -592,14 +592,14 @@ Public Class Form3
                                     ' If the maritime commerce law is among the names found, it is
                                     ' chosen regardless of position.
                                     If loimarkaz = "التجارة البحرية" Then
-                                        IsTELEcoLoi = True
+                                        IsLoiCommerceMaritime = True
                                     End If
                                     CollLoisMarkaz.Add(Format(Pos, "000") & "@" & loimarkaz)
                                 End If
                             Next
                         Next
                         If CollLoisMarkaz.Count > 0 Then
-                            If IsTELEcoLoi = True Then
+                            If IsLoiCommerceMaritime = True Then
                                 LOI_LawArticle = "التجارة البحرية"
                             Else
                                 ' Otherwise the "position@law" strings, the position padded to
@@ -1090,9 +1090,9 @@ Public Class Form3
             lbxBookmarksH.Items.Clear()
             For Each bookmark As String In collBookmarks
                 If bookmark Like "*" & tbxRechinBookmarks.Text & "*" Then
-                    Dim strBabiha() As String = Split(bookmark, separat)
-                    lbxBookmarks.Items.Add(strBabiha(0))
-                    lbxBookmarksH.Items.Add(strBabiha(1))
+                    Dim strBookmark() As String = Split(bookmark, separat)
+                    lbxBookmarks.Items.Add(strBookmark(0))
+                    lbxBookmarksH.Items.Add(strBookmark(1))
                 End If
             Next
         Catch ex As Exception
@@ -1111,9 +1111,9 @@ Public Class Form3
             lbxBookmarks.Items.Clear()
             lbxBookmarksH.Items.Clear()
             For Each bookmark As String In collBookmarks
-                Dim strBabiha() As String = Split(bookmark, separat)
-                lbxBookmarks.Items.Add(strBabiha(0))
-                lbxBookmarksH.Items.Add(strBabiha(1))
+                Dim strBookmark() As String = Split(bookmark, separat)
+                lbxBookmarks.Items.Add(strBookmark(0))
+                lbxBookmarksH.Items.Add(strBookmark(1))
             Next
         End If
     End Sub
@@ -1391,9 +1391,9 @@ Public Class Form3
                 lbxBookmarks.Items.Clear()
                 lbxBookmarksH.Items.Clear()
                 For Each bookmark As String In collBookmarks
-                    Dim strBabiha() As String = Split(bookmark, separat)
-                    lbxBookmarks.Items.Add(strBabiha(0))
-                    lbxBookmarksH.Items.Add(strBabiha(1))
+                    Dim strBookmark() As String = Split(bookmark, separat)
+                    lbxBookmarks.Items.Add(strBookmark(0))
+                    lbxBookmarksH.Items.Add(strBookmark(1))
                 Next
             End If
         Catch ex As Exception
